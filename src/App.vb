@@ -1,5 +1,5 @@
-Imports ZenvitorVideo
-Imports Zenvitor.CommUtilities
+Imports ApowersoftVideo
+Imports Apowersoft.CommUtilities
 
 Public Class Ads
 
@@ -78,7 +78,7 @@ Public Class App
     Public Const SupportEmail As String = "support@vendor.example"
     Public Shared Property AppVersion As String = "v2.1.8 (Build 08/05/2015)"
     Public Shared Property AppType As String = ""
-    Public Shared Property AV As ZenvitorVideo.ZenvitorVideo
+    Public Shared Property AV As ApowersoftVideo.ApowersoftVideo
 
     Public Shared ReadOnly Property Copyright As String
         Get

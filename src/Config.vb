@@ -126,6 +126,7 @@ Public Class Config
             App.AppType = Utils.INI.GetINI("Main", "Type", "", fileConfig)
             appLanguage = Utils.INI.GetINI("Main", "Language", "English", fileConfig)
             appExitConfirm = Utils.INI.GetINI("Main", "ExitConfirm", True, fileConfig)
+            appCloseToTray = Utils.INI.GetINI("Main", "CloseToTray", False, fileConfig)
             appShowAds = Utils.INI.GetINI("Main", "ShowAds", True, fileConfig)
             ' When no date is stored, the current time as text is used.
             appShowAdsDate = Utils.INI.GetINI("Main", "ShowAdsDate", Now.ToString, fileConfig)
@@ -204,6 +205,7 @@ Public Class Config
         Try
             Utils.INI.WriteINI("Main", "Language", appLanguage, fileConfig)
             Utils.INI.WriteINI("Main", "ExitConfirm", appExitConfirm, fileConfig)
+            Utils.INI.WriteINI("Main", "CloseToTray", appCloseToTray, fileConfig)
             Utils.INI.WriteINI("Main", "ShowAds", appShowAds, fileConfig)
             Utils.INI.WriteINI("Main", "ShowAdsDate", appShowAdsDate, fileConfig)
             Utils.INI.WriteINI("Main", "DownloadDeleteConfirm", downloadDeleteConfirm, fileConfig)

@@ -342,7 +342,7 @@ Public Class VideoDownloader
 			.DownloadStatus = _s
 
 			Select Case (_s)
-				Case DownloadStatus.Waiting
+				Case DownloadStatus.Waitting
 				Case DownloadStatus.Downloading
 					debug("Downloading")
 				Case DownloadStatus.Stopped

@@ -103,6 +103,17 @@ Public Overrides Property Text() As String
         End Set
     End Property
 
+    ''' <summary>
+    ''' Starts a drag of the host form from the title bar: frmMain_MouseMove keeps the cursor at
+    ''' this offset from the form's top-left until frmMain_MouseUp.
+    ''' </summary>
+    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If form IsNot Nothing Then
+            mouse_offset = New Point(MousePosition.X - form.Left, MousePosition.Y - form.Top)
+            ismove = True
+        End If
+    End Sub
+
     Private Sub frmMain_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pTopLoop.MouseUp, lblTitle.MouseUp, picLogo.MouseUp
         ' Ends the drag, so later mouse moves without a fresh MouseDown leave the form where it
         ' is.

@@ -131,7 +131,7 @@ Public Class ctlDownloadItem
                 Select Case _download_status
                     Case DownloadStatus.Waitting
                         picStatus.Image = My.Resources.download_waiting
-                    Case DownloadStatus.Pending, DownloadStatus.Downloading
+                    Case DownloadStatus.Requesting, DownloadStatus.Downloading
                         picStatus.Image = My.Resources.downloading
                     Case DownloadStatus.Error
                         picStatus.Image = My.Resources.downloaderror
@@ -301,6 +301,32 @@ Public Class ctlDownloadItem
     Public Sub debug(ByVal content As String)
         ' Each entry is prefixed with the current time and ends with a newline.
         Logs.Append(Now & "  " & content & vbNewLine)
+    End Sub
+
+    Public Sub Start() ' Download on a worker thread, or convert a local or downloaded file.
+        Try
+            If DownloadStatus = DownloadStatus.Complete Then
+                StartConvert()
+            Else
+                Dim th As New Threading.Thread(AddressOf vd.Start)
+                th.IsBackground = True
+                th.Start()
+            End If
+        Catch ex As Exception
+            log(ex.ToString)
+        End Try
+    End Sub
+
+    Public Sub StartConvert() ' Convert DownloadedFullName on a worker thread.
+        Try
+            ' The converter shows its progress as a share of the input's play time in seconds.
+            totalDuration = Val(New MediaInfoWrapper.MediaInfo(DownloadedFullName).General(0).PlayTime) / 1000
+            Dim th As New Threading.Thread(AddressOf vc.Start)
+            th.IsBackground = True
+            th.Start()
+        Catch ex As Exception
+            log(ex.ToString)
+        End Try
     End Sub
 
     Public Sub Wait()  ' Set for waiting for download.

@@ -61,7 +61,7 @@ Public Class frmMessageBox
                 btnNo.Visible = False
                 picImage.Image = My.Resources.MsgOKImage
                 Tools.PlaySound.Question()
-            Case messageBoxStyle.YesNo
+            Case messageBoxStyle.Question
                 btnOK.Visible = False
                 btnYes.Visible = True
                 btnNo.Visible = True

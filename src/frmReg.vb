@@ -109,7 +109,7 @@ Public Class frmReg
                 Exit Sub
             End If
 
-            If Not Zenvitor.CommUtilities.License.IsValidEmail(username, 255) Then
+            If Not Apowersoft.CommUtilities.License.IsValidEmail(username, 255) Then
                 messageBox.showErrorMessagebox(Lang.registerInvalidEmail, Me, False)
                 Exit Sub
             End If

@@ -1,4 +1,4 @@
-Imports Zenvitor
+Imports Apowersoft
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmVideoPreview

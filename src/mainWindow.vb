@@ -429,6 +429,17 @@ Public Class mainWindow
 
 #Region "frmMain move"
     ''' <summary>
+    ''' Starts a drag of the host form from the title bar: frmMain_MouseMove keeps the cursor at
+    ''' this offset from the form's top-left until frmMain_MouseUp.
+    ''' </summary>
+    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If form IsNot Nothing Then
+            mouse_offset = New Point(MousePosition.X - form.Left, MousePosition.Y - form.Top)
+            ismove = True
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Ends a drag. Later mouse moves over the title bar no longer move the form until ismove is
     ''' set again.
     ''' </summary>

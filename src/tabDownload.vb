@@ -627,22 +627,22 @@ Public Class tabDownload
                     menuConvertStop.Visible = False
 
                     Select Case downloadItem.DownloadStatus
-                        Case DownloadStatus.Work, DownloadStatus.Queue
+                        Case DownloadStatus.Downloading, DownloadStatus.Waitting
                             'stop download 
 
                             menuDownloadStart.Enabled = False
                             menuPlay.Enabled = False
                             menuFileInformation.Enabled = False
 
-                        ' A paused download gets neither Start nor Pause here; only the other
-                        ' enabled items stay usable.
-                        Case DownloadStatus.Pause
+                        ' A download still requesting its link gets neither Start nor Pause here;
+                        ' only the other enabled items stay usable.
+                        Case DownloadStatus.Requesting
                             'not download complete
 
                             menuDownloadStart.Enabled = False
                             menuDownloadPause.Enabled = False
 
-                        Case DownloadStatus.timeOut
+                        Case DownloadStatus.Error
                             'network error/timeout
 
                             'pause disable
@@ -654,7 +654,7 @@ Public Class tabDownload
                             menuDownloadPause.Enabled = False
                             menuPlay.Enabled = False
 
-                        Case DownloadStatus.None
+                        Case DownloadStatus.Stopped
                             menuDownloadPause.Enabled = False
                             menuPlay.Enabled = False
 
@@ -685,13 +685,13 @@ Public Class tabDownload
                                 menuConvertStop.Visible = False
                             End If
 
-                        Case ConvertStatus.Pause
+                        Case ConvertStatus.Stopped
                             menuConvertStart.Enabled = True
                             menuConvertStop.Enabled = False
 
-                        Case ConvertStatus.timeout
+                        Case ConvertStatus.Error
 
-                        Case ConvertStatus.None
+                        Case ConvertStatus.Waitting
 
                     End Select
 
