@@ -199,7 +199,8 @@ Namespace libZPlay
             Public Length As TStreamTime
 
             'can contain some information about the codecs used to decode this stream
-            <FieldOffset(44)> _
+            '(a reference field sits on a pointer-size boundary: 48, not 44, on a 64-bit runtime)
+            <FieldOffset(48)> _
             Public Description As String
         End Structure
 

@@ -24,6 +24,8 @@ Namespace MediaInfoWrapper
         Public Property Audio As New List(Of AudioInfo)
 
         Public Sub New(file As String)
+            ' The library is native: the program's Windows separators are turned into this system's.
+            file = file.Replace("\"c, IO.Path.DirectorySeparatorChar)
             Dim handle As IntPtr = MediaInfoA_New()
             Try
                 If IO.File.Exists(file) AndAlso MediaInfoA_Open(handle, Utf8(file)) <> IntPtr.Zero Then

@@ -93,7 +93,7 @@ Namespace libZPlay
                 Dim rate As Integer = Mp3Rates(rateIndex) \ If(version = 3, 1, If(version = 2, 2, 4))
                 Dim kbps As Integer = Mp3Bitrates(If(version = 3, 0, 1), bitrateIndex)
                 Dim frameSamples As Integer = If(version = 3, 1152, 576)
-                Dim length As Integer = frameSamples \ 8 * kbps * 1000 \ rate + ((b(pos + 2) >> 1) And 1)
+                Dim length As Integer = (frameSamples \ 8) * kbps * 1000 \ rate + ((b(pos + 2) >> 1) And 1)
                 If frames = 0 Then
                     info.SamplingRate = rate
                     info.ChannelNumber = If((b(pos + 3) >> 6) = 3, 1, 2)
