@@ -3,8 +3,9 @@ Imports System.Threading
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Points the program's files at a fresh temporary folder, loads the output profiles, and helps
-''' with media files, waiting on worker threads and a local web server.
+''' Points the program's files at a fresh temporary folder and does what the program's Startup
+''' does; helps with media files, the program's modal windows, waiting on worker threads and a
+''' local web server.
 ''' </summary>
 Public Module TestEnv
     Public Function Setup() As String
@@ -20,9 +21,62 @@ Public Module TestEnv
         Config.downloadAskOutputFormat = False
         Config.downloadDeleteConfirm = True
         Config.playlistDeleteConfirm = True
+        Config.appShowAds = False
         VideoConverter.ReadProfile()
         Reg.Init()
+        App.AV = New ApowersoftVideo.ApowersoftVideo
+        ' The program finds its Lang folder beside the executable; the tests' host lives elsewhere.
+        Lang.Languages = {New Lang.LanguageInfo With {.FileFullName = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Lang", "English.xml")}}
         Return dir
+    End Function
+
+    ''' <summary>frmMain as the program creates and shows it, its trial reminder answered with Later.</summary>
+    Public Function ShowMain() As frmMain
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
+        Dim forms As Object = GetType(frmMain).Assembly.GetType("YouTubeMusicConverter.My.MyProject").GetProperty("Forms", flags).GetValue(Nothing)
+        Dim main As frmMain = forms.GetType().GetProperty("frmMain", flags).GetValue(forms)
+        Answering(Of frmTrialReminder)(DialogResult.OK, Sub() main.Show())
+        Return main
+    End Function
+
+    ''' <summary>
+    ''' Runs the action while a timer answers the first modal window of type T, after prepare has
+    ''' set it up (and answered it, where answer is None); returns that window's text (a message
+    ''' box's prompt), or Nothing if none showed.
+    ''' </summary>
+    Public Function Answering(Of T As Form)(answer As DialogResult, action As Action, Optional prepare As Action(Of T) = Nothing) As String
+        Dim seen As String = Nothing
+        Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       For Each f As T In Application.OpenForms.OfType(Of T)().ToArray()
+                                           If f.Modal AndAlso f.Visible AndAlso seen Is Nothing Then
+                                               If prepare IsNot Nothing Then prepare(f)
+                                               Dim box As frmMessageBox = TryCast(f, frmMessageBox)
+                                               seen = If(box IsNot Nothing, box.rtb.Text, f.Text)
+                                               If answer <> DialogResult.None Then f.DialogResult = answer
+                                           End If
+                                       Next
+                                   End Sub
+            timer.Start()
+            action()
+            WaitUntil(Function() seen IsNot Nothing, 20)
+        End Using
+        Return seen
+    End Function
+
+    ''' <summary>Clicks a control as the mouse would, raising its Click event.</summary>
+    Public Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Shows the control in a form of its own, so that it loads.</summary>
+    Public Function Host(Of T As Control)(c As T) As T
+        Dim f As New Form With {.ShowInTaskbar = False, .Size = New Size(700, 600)}
+        c.Dock = DockStyle.Fill
+        f.Controls.Add(c)
+        f.Show()
+        Application.DoEvents()
+        Return c
     End Function
 
     ''' <summary>Pumps the UI messages until the condition holds or the time runs out.</summary>
@@ -49,7 +103,7 @@ Public Module TestEnv
         End Using
     End Sub
 
-    ''' <summary>Serves a folder with nginx on a free port of 127.0.0.1; returns its address.</summary>
+    ''' <summary>Serves a folder with nginx on a free port of 127.0.0.1.</summary>
     Public Class LocalSite
         Implements IDisposable
         Private ReadOnly run As String
