@@ -22,6 +22,10 @@ Public Class SearchTests
             Assert.Equal("Quiet Piano Evening", hit.videoTitle)
             Assert.Equal("00:02", hit.videoDuration)
             Assert.Equal("https://www.youtube.com/watch?v=abc", hit.videoUrl)
+            hit.Selected = True
+            tab.cmsSearch.Show(tab, Point.Empty)
+            tab.menuCopyURL.PerformClick()
+            Assert.Equal("https://www.youtube.com/watch?v=abc", Clipboard.GetText().Trim())
 
             Assert.Equal(Lang.commSearchNoMusic, TestEnv.Answering(Of frmMessageBox)(DialogResult.OK, Sub() tab.StartSearch("piano drum")))
             Assert.Equal(1, tab.pMain.Controls.Count)
