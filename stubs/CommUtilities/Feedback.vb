@@ -3,7 +3,6 @@
 Namespace Apowersoft.CommUtilities
     Public Enum enumFeedbackType
         Provider
-        Client
     End Enum
 
     Public Class Feedback

@@ -5,7 +5,6 @@
 Namespace Apowersoft.CommUtilities
     Public Enum enumLicenseLocation
         CurrentUser
-        LocalMachine
     End Enum
 
     Public Enum enumLicenseState
@@ -35,8 +34,7 @@ Namespace Apowersoft.CommUtilities
 
         Public Sub New(name As String, type As String, location As enumLicenseLocation, compare As ILicenseCompare)
             m_compare = compare
-            Dim folder As Environment.SpecialFolder = If(location = enumLicenseLocation.CurrentUser, Environment.SpecialFolder.ApplicationData, Environment.SpecialFolder.CommonApplicationData)
-            m_file = Path.Combine(Environment.GetFolderPath(folder), name, "license" & type & ".txt")
+            m_file = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), name, "license" & type & ".txt")
             Verify()
         End Sub
 

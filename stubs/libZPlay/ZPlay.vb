@@ -5,12 +5,10 @@
 Namespace libZPlay
     Public Enum TCallbackMessage
         MsgStop = 1
-        MsgPlay = 2
     End Enum
 
     Public Structure TStreamStatus
         Public fPlay As Boolean
-        Public fPause As Boolean
     End Structure
 
     Public Class ZPlay
@@ -182,7 +180,6 @@ Namespace libZPlay
 
         Public Sub GetStatus(ByRef status As TStreamStatus)
             status.fPlay = playing AndAlso clock.IsRunning AndAlso PositionMs() < lengthMs
-            status.fPause = playing AndAlso Not clock.IsRunning
         End Sub
 
         Public Sub GetPosition(ByRef time As TStreamTime)
