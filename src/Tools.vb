@@ -18,9 +18,17 @@ Public Module Tools
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Opens a file, folder or link with the desktop's program for it; outside Windows through
+    ''' xdg-open, since Mono's shell execute finds no handler there.
+    ''' </summary>
     Public Sub Open(ByVal path As String)
         Try
-            Process.Start(path)
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                Process.Start(New ProcessStartInfo("xdg-open", """" & path.Replace("\"c, IO.Path.DirectorySeparatorChar) & """") With {.UseShellExecute = False})
+            Else
+                Process.Start(path)
+            End If
         Catch ex As Exception
             log(ex.ToString)
         End Try

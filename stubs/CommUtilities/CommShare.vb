@@ -13,7 +13,7 @@ Namespace Apowersoft.CommUtilities
                 Dim link As String = String.Format(Services(i, 1), Uri.EscapeDataString(text), Uri.EscapeDataString(url))
                 Dim item As New ToolStripMenuItem(Services(i, 0))
                 item.Tag = link
-                AddHandler item.Click, Sub() Process.Start(link)
+                AddHandler item.Click, Sub() Process.Start(New ProcessStartInfo("xdg-open", """" & link & """") With {.UseShellExecute = False})
                 menu.Items.Add(item)
             Next
         End Sub

@@ -37,7 +37,7 @@ Namespace Apowersoft.CommUtilities
         End Function
 
         Public Sub StartFeedback(wait As Boolean)
-            Process.Start(Compose())
+            Process.Start(New ProcessStartInfo("xdg-open", """" & Compose() & """") With {.UseShellExecute = False})
         End Sub
     End Class
 End Namespace
