@@ -139,7 +139,7 @@ Public Class Config
 
             convertProfileID = Utils.INI.GetINI("Convert", "ProfileID", 0, fileConfig)
             convertSampleRate = Utils.INI.GetINI("Convert", "SampleRate", 44100, fileConfig)
-            convertBitrate = Utils.INI.GetINI("Convert", "Bitrate", 256, fileConfig)
+            convertBitrate = Utils.INI.GetINI("Convert", "Bitrate", "256 KB", fileConfig)
             convertChannels = Utils.INI.GetINI("Convert", "Channels", "Stereo", fileConfig)
             convertEncoder = Utils.INI.GetINI("Convert", "Encoder", "libmp3lame", fileConfig)
             convertDeleteVideo = Utils.INI.GetINI("Convert", "DeleteVideo", True, fileConfig)

@@ -40,6 +40,8 @@ Public Class LicenceTests
     <Fact>
     Public Sub SettingsSurviveASaveAndARead()
         Dim dir As String = TestEnv.Setup()
+        Config.Read()
+        Assert.Equal("256 KB", Config.convertBitrate)
         Config.appLanguage = "English"
         Config.playlistDeleteConfirm = False
         Config.downloadOutputFolder = Path.Combine(dir, "music")
