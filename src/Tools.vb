@@ -35,7 +35,7 @@ Public Module Tools
     End Sub
 
     Public Sub OpenFolderAndSelectedFile(ByVal file As String)
-        Open(IO.Path.GetDirectoryName(file))
+        Open(IO.Path.GetDirectoryName(file.Replace("\"c, IO.Path.DirectorySeparatorChar)))
     End Sub
 
     Public Sub DeleteFile(ByVal file As String)
@@ -184,9 +184,7 @@ Public Module Tools
 
         Public Shared Sub DownloadCompleted()
             Try
-                Using player As New Media.SoundPlayer(My.Resources.download_complete)
-                    player.Play()
-                End Using
+                Call New Media.SoundPlayer(My.Resources.download_complete).Play()
             Catch ex As Exception
                 log(ex.ToString)
             End Try
