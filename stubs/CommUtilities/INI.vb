@@ -2,15 +2,25 @@
 ' "[section]" and "key=value" lines of a text file.
 Namespace Apowersoft.CommUtilities.Utils
     Public Class INI
+        ''' <summary>The section a "[name]" line opens, or Nothing for any other line.</summary>
+        Private Shared Function SectionOf(t As String) As String
+            If t.StartsWith("[") AndAlso t.EndsWith("]") Then Return t.Substring(1, t.Length - 2)
+            Return Nothing
+        End Function
+
+        Private Shared Function IsKey(t As String, key As String) As Boolean
+            Return t.Contains("=") AndAlso t.Substring(0, t.IndexOf("=")).Trim().Equals(key, StringComparison.OrdinalIgnoreCase)
+        End Function
+
         Public Shared Function GetINI(section As String, key As String, defaultValue As String, file As String) As String
             If Not IO.File.Exists(file) Then Return defaultValue
             Dim current As String = ""
             For Each line As String In IO.File.ReadAllLines(file)
                 Dim t As String = line.Trim()
-                If t.StartsWith("[") AndAlso t.EndsWith("]") Then
-                    current = t.Substring(1, t.Length - 2)
-                ElseIf current.Equals(section, StringComparison.OrdinalIgnoreCase) AndAlso t.Contains("=") Then
-                    If t.Substring(0, t.IndexOf("=")).Trim().Equals(key, StringComparison.OrdinalIgnoreCase) Then Return t.Substring(t.IndexOf("=") + 1).Trim()
+                If SectionOf(t) IsNot Nothing Then
+                    current = SectionOf(t)
+                ElseIf current.Equals(section, StringComparison.OrdinalIgnoreCase) AndAlso IsKey(t, key) Then
+                    Return t.Substring(t.IndexOf("=") + 1).Trim()
                 End If
             Next
             Return defaultValue
@@ -23,9 +33,9 @@ Namespace Apowersoft.CommUtilities.Utils
             Dim sectionEnd As Integer = -1
             For i As Integer = 0 To lines.Count - 1
                 Dim t As String = lines(i).Trim()
-                If t.StartsWith("[") AndAlso t.EndsWith("]") Then
-                    current = t.Substring(1, t.Length - 2)
-                ElseIf current.Equals(section, StringComparison.OrdinalIgnoreCase) AndAlso t.Contains("=") AndAlso t.Substring(0, t.IndexOf("=")).Trim().Equals(key, StringComparison.OrdinalIgnoreCase) Then
+                If SectionOf(t) IsNot Nothing Then
+                    current = SectionOf(t)
+                ElseIf current.Equals(section, StringComparison.OrdinalIgnoreCase) AndAlso IsKey(t, key) Then
                     lines(i) = key & "=" & value
                     IO.File.WriteAllLines(file, lines)
                     Return
