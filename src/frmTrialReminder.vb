@@ -65,6 +65,13 @@ Public Class frmTrialReminder
     End Sub
 
     '=============================================
+    ' Event: Support Email Link Click
+    '=============================================
+    Private Sub llsupportEmail_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llsupportEmail.LinkClicked
+        Tools.Open("mailto:" & App.SupportEmail)
+    End Sub
+
+    '=============================================
     ' Event: Btn Later Click
     '=============================================
     Private Sub btnLater_MyClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLater.MyClick

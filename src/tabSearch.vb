@@ -382,7 +382,7 @@ Public Class tabSearch
                         ' Puts each selected item's URL on its own line, in panel order.
                         sb.Append(item.videoUrl & vbCrLf)
                     Next
-                    My.Computer.Clipboard.SetText(sb.ToString().Trim(ControlChars.Cr))
+                    My.Computer.Clipboard.SetText(sb.ToString().TrimEnd(ControlChars.Cr, ControlChars.Lf))
                 End If
             Catch ex As Exception
                 Tools.log(ex.ToString)

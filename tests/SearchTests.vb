@@ -25,7 +25,7 @@ Public Class SearchTests
             hit.Selected = True
             tab.cmsSearch.Show(tab, Point.Empty)
             tab.menuCopyURL.PerformClick()
-            Assert.Equal("https://www.youtube.com/watch?v=abc", Clipboard.GetText().Trim())
+            Assert.Equal("https://www.youtube.com/watch?v=abc", Clipboard.GetText())
 
             Assert.Equal(Lang.commSearchNoMusic, TestEnv.Answering(Of frmMessageBox)(DialogResult.OK, Sub() tab.StartSearch("piano drum")))
             Assert.Equal(1, tab.pMain.Controls.Count)
