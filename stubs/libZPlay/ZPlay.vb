@@ -1,7 +1,7 @@
 ' Stand-in for libZPlay.ZPlay, the wrapper of a native Windows player library, compiled into
 ' the program beside src/libZPlay. The sound device is not rebuilt: playback runs on a clock.
-' The stream's format, sampling rate, channels and length are read from its bytes (MP3 frames,
-' WAV headers).
+' The stream's sampling rate, channels and length are read from its bytes by Debian's ffprobe,
+' fed on its standard input.
 Namespace libZPlay
     Public Enum TCallbackMessage
         MsgStop = 1
@@ -33,6 +33,9 @@ Namespace libZPlay
             If text = "RIFF" Then Return TStreamFormat.sfWav
             If text = "OggS" Then Return TStreamFormat.sfOgg
             If text = "fLaC" Then Return TStreamFormat.sfFLAC
+            If size > 1 AndAlso b(0) = &HB AndAlso b(1) = &H77 Then Return TStreamFormat.sfAC3
+            ' An AAC ADTS header has the MPEG sync bits with layer 0; MPEG audio layers I to III are 3 to 1.
+            If size > 1 AndAlso b(0) = &HFF AndAlso (b(1) And &HF6) = &HF0 Then Return TStreamFormat.sfAacADTS
             If text.StartsWith("ID3") OrElse (size > 1 AndAlso b(0) = &HFF AndAlso (b(1) And &HE0) = &HE0) Then Return TStreamFormat.sfMp3
             Return TStreamFormat.sfUnknown
         End Function
@@ -41,18 +44,37 @@ Namespace libZPlay
             StopPlayback()
             info = New TStreamInfo()
             If format = TStreamFormat.sfAutodetect Then format = Detect(data, CInt(Math.Min(size, 12)))
-            Select Case format
-                Case TStreamFormat.sfMp3
-                    If Not ReadMp3(data, size) Then Return Fail("No MPEG audio frame found in the stream.")
-                Case TStreamFormat.sfWav
-                    If Not ReadWav(data, size) Then Return Fail("The WAV stream has no fmt or data chunk.")
-                Case Else
-                    Return Fail("Unsupported stream format: " & format.ToString())
-            End Select
+            If format = TStreamFormat.sfUnknown Then Return Fail("Unsupported stream format: " & format.ToString())
+            Dim values As New Dictionary(Of String, String)
+            Dim start As New ProcessStartInfo("ffprobe", "-v error -select_streams a:0 -show_entries stream=codec_name,sample_rate,channels,bit_rate:packet=pts_time,duration_time -of default=nw=1 -") With {
+                .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True, .RedirectStandardError = True}
+            Using p As Process = Process.Start(start)
+                ' Fed on its own thread, as ffprobe writes a line for each packet while it reads.
+                Dim feed As Threading.Tasks.Task = Threading.Tasks.Task.Run(
+                    Sub()
+                        Try
+                            p.StandardInput.BaseStream.Write(data, 0, CInt(size))
+                            p.StandardInput.Close()
+                        Catch ex As IO.IOException ' ffprobe stops reading a stream it can't open
+                        End Try
+                    End Sub)
+                ' One key=value a line; the last packet's pts_time and duration_time are kept.
+                For Each line As String In p.StandardOutput.ReadToEnd().Split(ControlChars.Lf)
+                    Dim pair As String() = line.Trim().Split("="c)
+                    If pair.Length = 2 Then values(pair(0)) = pair(1)
+                Next
+                lastError = p.StandardError.ReadToEnd().Trim()
+                feed.Wait()
+            End Using
+            If Not values.ContainsKey("sample_rate") OrElse Not values.ContainsKey("pts_time") Then Return Fail("No audio stream found. " & lastError)
+            info.SamplingRate = CInt(values("sample_rate"))
+            info.ChannelNumber = CInt(values("channels"))
+            info.Bitrate = CInt(Val(values("bit_rate")))
+            info.Description = values("codec_name")
+            lengthMs = CLng((Val(values("pts_time")) + Val(values("duration_time"))) * 1000)
             info.Length.sec = CUInt(lengthMs \ 1000)
             info.Length.ms = CUInt(lengthMs Mod 1000)
             info.Length.samples = CUInt(lengthMs * info.SamplingRate \ 1000)
-            info.Description = format.ToString().Substring(2)
             lastError = ""
             Return True
         End Function
@@ -60,71 +82,6 @@ Namespace libZPlay
         Private Function Fail(message As String) As Boolean
             lastError = message
             lengthMs = 0
-            Return False
-        End Function
-
-        Private Shared ReadOnly Mp3Bitrates As Integer(,) = {
-            {0, 32, 40, 48, 56, 64, 80, 96, 112, 128, 160, 192, 224, 256, 320},
-            {0, 8, 16, 24, 32, 40, 48, 56, 64, 80, 96, 112, 128, 144, 160}}
-        Private Shared ReadOnly Mp3Rates As Integer() = {44100, 48000, 32000}
-
-        ''' <summary>Walks the Layer III frames after any ID3v2 tag, adding up their samples.</summary>
-        Private Function ReadMp3(b As Byte(), size As Long) As Boolean
-            Dim pos As Long = 0
-            If size > 10 AndAlso b(0) = AscW("I"c) AndAlso b(1) = AscW("D"c) AndAlso b(2) = AscW("3"c) Then
-                pos = 10 + ((CLng(b(6)) << 21) Or (CLng(b(7)) << 14) Or (CLng(b(8)) << 7) Or b(9))
-            End If
-            Dim samples As Long = 0, frames As Long = 0, bits As Long = 0
-            While pos + 4 <= size
-                If b(pos) <> &HFF OrElse (b(pos + 1) And &HE0) <> &HE0 Then
-                    pos += 1
-                    Continue While
-                End If
-                Dim version As Integer = (b(pos + 1) >> 3) And 3 ' 3 = MPEG1, 2 = MPEG2, 0 = MPEG2.5
-                Dim layer As Integer = (b(pos + 1) >> 1) And 3 ' 1 = Layer III
-                Dim bitrateIndex As Integer = b(pos + 2) >> 4
-                Dim rateIndex As Integer = (b(pos + 2) >> 2) And 3
-                If version = 1 OrElse layer <> 1 OrElse bitrateIndex = 0 OrElse bitrateIndex = 15 OrElse rateIndex = 3 Then
-                    pos += 1
-                    Continue While
-                End If
-                Dim rate As Integer = Mp3Rates(rateIndex) \ If(version = 3, 1, If(version = 2, 2, 4))
-                Dim kbps As Integer = Mp3Bitrates(If(version = 3, 0, 1), bitrateIndex)
-                Dim frameSamples As Integer = If(version = 3, 1152, 576)
-                Dim length As Integer = (frameSamples \ 8) * kbps * 1000 \ rate + ((b(pos + 2) >> 1) And 1)
-                If frames = 0 Then
-                    info.SamplingRate = rate
-                    info.ChannelNumber = If((b(pos + 3) >> 6) = 3, 1, 2)
-                End If
-                frames += 1
-                samples += frameSamples
-                bits += kbps
-                pos += length
-            End While
-            If frames = 0 Then Return False
-            info.Bitrate = CInt(bits \ frames) * 1000
-            info.VBR = False
-            lengthMs = samples * 1000 \ info.SamplingRate
-            Return True
-        End Function
-
-        Private Function ReadWav(b As Byte(), size As Long) As Boolean
-            Dim pos As Integer = 12
-            Dim byteRate As Integer = 0
-            While pos + 8 <= size
-                Dim id As String = Global.System.Text.Encoding.ASCII.GetString(b, pos, 4)
-                Dim chunk As Integer = BitConverter.ToInt32(b, pos + 4)
-                If id = "fmt " Then
-                    info.ChannelNumber = BitConverter.ToInt16(b, pos + 10)
-                    info.SamplingRate = BitConverter.ToInt32(b, pos + 12)
-                    byteRate = BitConverter.ToInt32(b, pos + 16)
-                    info.Bitrate = byteRate * 8
-                ElseIf id = "data" AndAlso byteRate > 0 Then
-                    lengthMs = Math.Min(chunk, size - pos - 8) * 1000L \ byteRate
-                    Return True
-                End If
-                pos += 8 + chunk + (chunk And 1)
-            End While
             Return False
         End Function
 
