@@ -193,7 +193,7 @@ Namespace libZPlay
 
             ''' <summary>
             ''' TStreamTime takes 28 bytes (12 bytes of counters plus a 16-byte TStreamHMSTime), so
-            ''' Length spans offsets 16 to 43 and Description must start at 44.
+            ''' Length spans offsets 16 to 43 and Description sits at 48, the first 8-byte boundary after it.
             ''' </summary>
             <FieldOffset(16)> _
             Public Length As TStreamTime
