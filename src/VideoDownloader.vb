@@ -236,6 +236,8 @@ Public Class VideoDownloader
 			If cl <= 0 Then
 				debug("Error: Incorrect music length->" & cl)
 				ShowStatus(DownloadStatus.Error)
+				CloseFileStream()
+				webResp.Close()
 				Exit Sub
 			End If
 
@@ -270,7 +272,7 @@ Public Class VideoDownloader
 						If DownloadStop Then
 							ShowStatus(DownloadStatus.Stopped)
 							Try
-								If strResponse.CanWrite Then strResponse.Close()
+								strResponse.Close()
 								If fs.CanWrite Then fs.Close()
 							Catch ex As Exception
 
@@ -288,6 +290,7 @@ Public Class VideoDownloader
 					debug("Error: " + ex.ToString)
 					strResponse.Close()
 					If fs IsNot Nothing Then fs.Close()
+					If _timer IsNot Nothing Then _timer.Dispose()
 					Exit Sub
 				End Try
 
@@ -299,14 +302,17 @@ Public Class VideoDownloader
 
 			_timer.Dispose()
 			Try
-				' The last step; a failed move is logged but still reported as Complete.
+				' The last step; a failed move, as onto a file of the same name, ends as Error.
 				File.Move(DownloadItem.TempFile, DownloadItem.DownloadedFullName)
 			Catch ex As Exception
 				debug("Error: " + ex.ToString)
+				ShowStatus(DownloadStatus.Error)
+				Exit Sub
 			End Try
 			ShowStatus(DownloadStatus.Complete)
 		Catch ex As Exception
 			Tools.log(ex.ToString)
+			CloseFileStream()
 			ShowStatus(DownloadStatus.Error)
 			debug("Error: " + ex.ToString)
 

@@ -52,7 +52,7 @@ Public Class commWindow
             ' pBottomRight_MouseEnter then sets SizeNWSE or Default.
             _sizable = NewSizable
             If (_sizable) Then
-                Me.pBottomRight.Cursor = System.Windows.Forms.Cursors.SizeNESW
+                Me.pBottomRight.Cursor = System.Windows.Forms.Cursors.SizeNWSE
             Else
                 Me.pBottomRight.Cursor = System.Windows.Forms.Cursors.Default
             End If
@@ -184,10 +184,11 @@ Public Overrides Property Text() As String
             Select Case m.Msg
                 Case WM_NCHITTEST
                     If True Then
-                        ' The low 16 bits of LParam give the screen X and the next 16 give Y.
-                        ' PointToClient then makes them relative to this control.
-                        Dim p As Point = New Point(CInt(m.LParam) And 65535, _
-                            CInt(m.LParam) >> 16 And 65535)
+                        ' The low 16 bits of LParam give the screen X and the next 16 give Y, both
+                        ' signed, as they are left of or above the primary monitor. PointToClient
+                        ' then makes them relative to this control.
+                        Dim p As Point = New Point(CInt(m.LParam.ToInt64() << 48 >> 48), _
+                            CInt(m.LParam.ToInt64() << 32 >> 48))
                         p = Me.PointToClient(p)
                         ' A maximized form keeps the default answer, so its edges offer no
                         ' resizing.

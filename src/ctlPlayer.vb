@@ -153,8 +153,8 @@ Public Class ctlPlayer
     End Class
     
     ''' <summary>
-    ''' The setter shows the muted image when the value is 0 but does not pass the value to the
-    ''' player; the next Play applies it.
+    ''' The setter shows the muted image when the value is 0, and the normal one otherwise, but does
+    ''' not pass the value to the player; the next Play applies it.
     ''' </summary>
     Public Property Volume() As Integer
         Get
@@ -164,6 +164,8 @@ Public Class ctlPlayer
             tbVolume.Value = value
             If tbVolume.Value = 0 Then
                 btnVolume.Image = My.Resources.vulome4
+            Else
+                btnVolume.Image = My.Resources.vulome1
             End If
         End Set
     End Property
@@ -308,7 +310,8 @@ Public Class ctlPlayer
                     mediaURL = Operate.getFileFromPosition(PlaylistListview.Controls.Count - 1)
                 End If
             End If
-            ' A missing or empty path does nothing, and isInit is still cleared below.
+            ' A missing or empty path does nothing, and isInit is still cleared below, as it is when
+            ' the file can't be opened or Play fails.
             If mediaURL <> "" AndAlso System.IO.File.Exists(mediaURL) Then
                 ' Stops the current track first so OnStopped is raised for it before OnPlay for
                 ' the new one.
@@ -338,6 +341,7 @@ Public Class ctlPlayer
                         br.Close()
                         fStream.Close()
                         Tools.messageBox.showErrorMessagebox(zPlayer.GetError(), frmMain, False)
+                        isInit = False
                         Exit Sub
                     End If
                     br.Close()
@@ -373,6 +377,7 @@ Public Class ctlPlayer
             isInit = False
         Catch ex As Exception
             Tools.log(ex.ToString)
+            isInit = False
         End Try
     End Sub
 

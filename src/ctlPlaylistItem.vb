@@ -53,6 +53,7 @@ Public Class ctlPlaylistItem
         Set(value As Boolean)
             Try
                 _IsPlaying = value
+                Dim oldFont As Font = lblTitle.Font
                 If _IsPlaying = True Then
                     Dim font As New Font(Me.Font.FontFamily, Me.Font.Size, FontStyle.Bold, GraphicsUnit.Point)
                     lblTitle.Font = font
@@ -80,6 +81,8 @@ Public Class ctlPlaylistItem
                     lblTitle.Width = lblDuration.Left - lblTitle.Left - 3
                     txtRename.Width = lblDuration.Left - txtRename.Left - 3
                 End If
+                ' A bold font made above is released once the title no longer uses it.
+                If oldFont.Bold AndAlso oldFont IsNot lblTitle.Font Then oldFont.Dispose()
             Catch ex As Exception
                 log(ex.ToString)
             End Try
@@ -337,7 +340,9 @@ Public Class ctlPlaylistItem
             If e.KeyCode = Keys.Enter Then
                 EndRename()
             ElseIf e.KeyCode = Keys.Escape Then
-                ' Escape hides the editor without calling EndRename directly.
+                ' Escape puts the shown name back first, so the EndRename that hiding the focused
+                ' box raises through LostFocus renames nothing.
+                txtRename.Text = lblTitle.Text
                 txtRename.Visible = False
                 lblTitle.Visible = True
             End If

@@ -50,6 +50,7 @@ Public Class ctlSearchItem
         Set(ByVal value As Boolean)
             Try
                 _isDownloading = value
+                Dim oldFont As Font = Me.lblTitle.Font
                 If _isDownloading Then
                     ' Built from the control's own family and size, so only the weight changes.
                     ' Clearing the flag restores the control's Font and black text.
@@ -62,6 +63,8 @@ Public Class ctlSearchItem
                     Me.lblTitle.ForeColor = Color.Black
                     Me.picStatus.Visible = False
                 End If
+                ' A bold font made above is released once the title no longer uses it.
+                If oldFont.Bold AndAlso oldFont IsNot Me.lblTitle.Font Then oldFont.Dispose()
             Catch ex As Exception
                 Tools.log(ex.ToString())
             End Try

@@ -32,14 +32,14 @@ Public Class ctlTabControl
     Private Sub pTop_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pTop.Paint
         Try
             Dim g As Graphics = e.Graphics
-            Dim outLine As New Pen(outLineColor)
-            Dim inLine As New Pen(inLineColor)
-            g.DrawLine(outLine, New Point(0, 0), New Point(pTop.Width, 0))
-            g.DrawLine(inLine, New Point(0, 1), New Point(pTop.Width, 1))
-            g.FillRectangle(New SolidBrush(Color.White), New Rectangle(0, 2, pContentLeft.Width, 3))
+            Using outLine As New Pen(outLineColor), inLine As New Pen(inLineColor)
+                g.DrawLine(outLine, New Point(0, 0), New Point(pTop.Width, 0))
+                g.DrawLine(inLine, New Point(0, 1), New Point(pTop.Width, 1))
+            End Using
+            g.FillRectangle(Brushes.White, New Rectangle(0, 2, pContentLeft.Width, 3))
             ' The two white fills overlap by three pixels, so together they make rows 2 to 4 white
             ' across the whole strip.
-            g.FillRectangle(New SolidBrush(Color.White), New Rectangle(pContentLeft.Width - 3, 2, pTop.Width - pContentLeft.Width + 3, 3))
+            g.FillRectangle(Brushes.White, New Rectangle(pContentLeft.Width - 3, 2, pTop.Width - pContentLeft.Width + 3, 3))
         Catch ex As Exception
             Tools.log(ex.ToString)
         End Try
@@ -48,15 +48,17 @@ Public Class ctlTabControl
     Private Sub pBottom_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pBottom.Paint
         Try
             Dim g As Graphics = e.Graphics
-            Dim outLine As New Pen(outLineColor)
-            Dim inLine As New Pen(inLineColor)
-            g.FillRectangle(New SolidBrush(fillLeftColor), New Rectangle(0, 2, pContentLeft.Width, 3))
-            g.FillRectangle(New SolidBrush(fillColor), New Rectangle(pContentLeft.Width - 3, 0, pBottom.Width + 3, 3))
+            Using fillLeft As New SolidBrush(fillLeftColor), fill As New SolidBrush(fillColor)
+                g.FillRectangle(fillLeft, New Rectangle(0, 0, pContentLeft.Width, 3))
+                g.FillRectangle(fill, New Rectangle(pContentLeft.Width - 3, 0, pBottom.Width + 3, 3))
+            End Using
 
             ' The lines are drawn after the fills so they lie on top of them; at the 5-pixel
             ' height they take rows 3 and 4.
-            g.DrawLine(inLine, New Point(0, pBottom.Height - 2), New Point(pBottom.Width, pBottom.Height - 2))
-            g.DrawLine(outLine, New Point(0, pBottom.Height - 1), New Point(pBottom.Width, pBottom.Height - 1))
+            Using outLine As New Pen(outLineColor), inLine As New Pen(inLineColor)
+                g.DrawLine(inLine, New Point(0, pBottom.Height - 2), New Point(pBottom.Width, pBottom.Height - 2))
+                g.DrawLine(outLine, New Point(0, pBottom.Height - 1), New Point(pBottom.Width, pBottom.Height - 1))
+            End Using
         Catch ex As Exception
             Tools.log(ex.ToString)
         End Try
@@ -65,10 +67,10 @@ Public Class ctlTabControl
     Private Sub pLeft_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pLeft.Paint
         Try
             Dim g As Graphics = e.Graphics
-            Dim outLine As New Pen(outLineColor)
-            Dim inLine As New Pen(inLineColor)
-            g.DrawLine(outLine, New Point(0, 0), New Point(0, pLeft.Height))
-            g.DrawLine(inLine, New Point(1, 0), New Point(1, pLeft.Height))
+            Using outLine As New Pen(outLineColor), inLine As New Pen(inLineColor)
+                g.DrawLine(outLine, New Point(0, 0), New Point(0, pLeft.Height))
+                g.DrawLine(inLine, New Point(1, 0), New Point(1, pLeft.Height))
+            End Using
         Catch ex As Exception
             Tools.log(ex.ToString)
         End Try
@@ -77,11 +79,11 @@ Public Class ctlTabControl
     Private Sub pRight_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pRight.Paint
         Try
             Dim g As Graphics = e.Graphics
-            Dim outLine As New Pen(outLineColor)
-            Dim inLine As New Pen(inLineColor)
-            ' Mirrors pLeft with the columns swapped, keeping the dark line on the outer edge.
-            g.DrawLine(inLine, New Point(0, 0), New Point(0, pRight.Height))
-            g.DrawLine(outLine, New Point(1, 0), New Point(1, pRight.Height))
+            Using outLine As New Pen(outLineColor), inLine As New Pen(inLineColor)
+                ' Mirrors pLeft with the columns swapped, keeping the dark line on the outer edge.
+                g.DrawLine(inLine, New Point(0, 0), New Point(0, pRight.Height))
+                g.DrawLine(outLine, New Point(1, 0), New Point(1, pRight.Height))
+            End Using
         Catch ex As Exception
             Tools.log(ex.ToString)
         End Try

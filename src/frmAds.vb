@@ -30,6 +30,7 @@ Public Class frmAds
 
     Private Sub frmAds_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         AddHandler Lang.onLanguageChanged, AddressOf Me.ChangeLanguageText
+        AddHandler Me.FormClosed, Sub() RemoveHandler Lang.onLanguageChanged, AddressOf Me.ChangeLanguageText
         Me.ChangeLanguageText()
 
         If Not Me.Owner Is Nothing Then
@@ -38,7 +39,7 @@ Public Class frmAds
             Me.Left = Me.Owner.Left + (Me.Owner.Width - Me.Width) / 2
             Me.Top = Me.Owner.Top + (Me.Owner.Height - Me.Height) / 2
         Else
-            Me.StartPosition = FormStartPosition.CenterScreen
+            Me.CenterToScreen()
         End If
     End Sub
 

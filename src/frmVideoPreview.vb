@@ -44,6 +44,7 @@ Public Class frmVideoPreview
         Me.Icon = My.Resources.logo
 
         AddHandler Lang.onLanguageChanged, AddressOf ChangeLanguageText
+        AddHandler Me.FormClosed, Sub() RemoveHandler Lang.onLanguageChanged, AddressOf ChangeLanguageText
         ChangeLanguageText()
 
         ' Docks beside the main window with a 3-pixel gap when it fits, e.g. main Right 900 plus

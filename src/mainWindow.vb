@@ -342,7 +342,7 @@ Public Class mainWindow
     ''' </summary>
     Private Sub LanguageItemClick(ByVal sender As ToolStripMenuItem, ByVal e As EventArgs)
         Try
-            If Config.appLanguage <> sender.Text Then
+            If Config.appLanguage <> sender.Tag Then
                 'Change language variables
                 Config.appLanguage = sender.Tag
                 Lang.ChangeLanguage(Config.appLanguage)
@@ -475,12 +475,12 @@ Public Class mainWindow
 
     ''' <summary>
     ''' Pressing the bottom edge, the right edge or the bottom-right grip releases capture and sends
-    ''' WM_SYSCOMMAND with the code 61448 to the host form. That hands the rest of the drag to the
-    ''' system.
+    ''' WM_SYSCOMMAND with the size code of that side (61446, 61442 or 61448) to the host form. That
+    ''' hands the rest of the drag to the system.
     ''' </summary>
     Private Sub btnResize_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pBottomLoop.MouseDown, pMianRight.MouseDown, pBottomRight.MouseDown
         ReleaseCapture()
-        SendMessage(form.Handle, WM_SYSCOMMAND, 61448, 0)
+        SendMessage(form.Handle, WM_SYSCOMMAND, If(sender Is pBottomLoop, 61446, If(sender Is pMianRight, 61442, 61448)), 0)
     End Sub
 
     ''' <summary>
@@ -496,9 +496,10 @@ Public Class mainWindow
             Select Case m.Msg
                 Case WM_NCHITTEST
                     If True Then
-                        ' LParam packs the screen x in its low 16 bits and y in its high 16 bits.
+                        ' LParam packs the screen x in its low 16 bits and y in its high 16 bits,
+                        ' both signed, as they are left of or above the primary monitor.
                         ' PointToClient then makes the point relative to this control.
-                        Dim pos As Point = New Point(CInt(m.LParam) And &HFFFF, (CInt(m.LParam) >> 16) And &HFFFF)
+                        Dim pos As Point = New Point(CInt(m.LParam.ToInt64() << 48 >> 48), CInt(m.LParam.ToInt64() << 32 >> 48))
                         pos = Me.PointToClient(pos)
                         ' When the form is maximized no border codes are returned, so its edges
                         ' cannot be grabbed.

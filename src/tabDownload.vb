@@ -164,6 +164,7 @@ Public Class tabDownload
                             log(ex.ToString)
                         End Try
                         p.Controls.Remove(item)
+                        item.Dispose()
                     Next
 
                     p.ResumeLayout()
@@ -222,6 +223,7 @@ Public Class tabDownload
                         log(ex.ToString)
                     End Try
                     p.Controls.Remove(item)
+                    item.Dispose()
                 Next
 
                 p.ResumeLayout()
@@ -241,7 +243,7 @@ Public Class tabDownload
                     ' and 2 in place.
                     For index = p.Controls.Count - 1 To 0 Step -1
                         If CType(p.Controls(index), ctlDownloadItem).ConvertStatus = ConvertStatus.Complete Then
-                            p.Controls.Remove(p.Controls(index))
+                            p.Controls(index).Dispose()
                         End If
                     Next
 
@@ -468,7 +470,9 @@ Public Class tabDownload
 
     Private Sub pControl_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles pControl.Paint
         ' Draws a one-pixel separator along the top edge of the bottom control bar.
-        e.Graphics.DrawLine(New Pen(Var.tabPageControlPanelSeparateLine), 0, 0, pControl.Width, 0)
+        Using separator As New Pen(Var.tabPageControlPanelSeparateLine)
+            e.Graphics.DrawLine(separator, 0, 0, pControl.Width, 0)
+        End Using
         Try
 
         Catch ex As Exception
@@ -811,6 +815,7 @@ Public Class tabDownload
                     Next
                 End If
             End With
+            ofd.Dispose()
         Catch ex As Exception
             log(ex.ToString)
         End Try

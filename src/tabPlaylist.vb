@@ -466,8 +466,8 @@ Public Class tabPlaylist
 
         ''' <summary>
         ''' Ignored while an add is running, or when files is Nothing, as after a cancelled dialog.
-        ''' Otherwise it stores the list and starts a new thread to check the files, so the UI stays
-        ''' responsive.
+        ''' Otherwise it marks an add as running, stores the list and starts a new thread to check
+        ''' the files, so the UI stays responsive.
         ''' </summary>
         Public Sub AddLocalFiles(ByVal files As String())
             If Not isAddingLocalFile Then
@@ -476,6 +476,7 @@ Public Class tabPlaylist
                     ' run process to add files
                     _localFiles = files
                     If _localFiles IsNot Nothing Then
+                        isAddingLocalFile = True
                         Dim th As New Threading.Thread(AddressOf _threadAddFiles)
                         th.Start()
                     End If
@@ -485,13 +486,14 @@ Public Class tabPlaylist
 
         ''' <summary>
         ''' Turns saved playlist entries into items on a background thread. Unlike the file
-        ''' overload, it does not check isAddingLocalFile.
+        ''' overload, it does not check isAddingLocalFile, but it sets it before the thread starts.
         ''' </summary>
         Public Sub AddLocalFiles(ByVal infos As Task.PlaylistTask.Info())
             If infos IsNot Nothing Then
                 ' run process to add files
                 _localTaskInfos = infos
                 If _localTaskInfos IsNot Nothing Then
+                    isAddingLocalFile = True
                     Dim th As New Threading.Thread(AddressOf _threadAddFiles)
                     th.Start()
                 End If
@@ -665,7 +667,9 @@ Public Class tabPlaylist
     ''' </summary>
     Private Sub pControl_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pControl.Paint
         Try
-            e.Graphics.DrawLine(New Pen(Var.tabPageControlPanelSeparateLine), 0, 0, pControl.Width, 0)
+            Using separator As New Pen(Var.tabPageControlPanelSeparateLine)
+                e.Graphics.DrawLine(separator, 0, 0, pControl.Width, 0)
+            End Using
         Catch ex As Exception
             log(ex.ToString)
         End Try

@@ -1,8 +1,8 @@
 Public Class tabSearch
     ''' <summary>
-    ''' Guards StartSearch against starting a second search. It is set to True on the worker thread
-    ''' only after the text is found non-empty, and cleared once results or the no-result message
-    ''' have been handed to the UI thread.
+    ''' Guards StartSearch against starting a second search. StartSearch sets it to True before it
+    ''' starts the worker thread, which clears it once results or the no-result message have been
+    ''' handed to the UI thread, when the text is empty, or when the search fails.
     ''' </summary>
     Private isSearching As Boolean = False
     ''' <summary>
@@ -44,7 +44,9 @@ Public Class tabSearch
     Private Sub pControl_Paint(sender As Object, e As PaintEventArgs) Handles pControl.Paint
         Try
             ' Draws a one-pixel separator along the top edge of the bottom control strip.
-            e.Graphics.DrawLine(New Pen(Var.tabPageControlPanelSeparateLine), 0, 0, Me.pControl.Width, 0)
+            Using separator As New Pen(Var.tabPageControlPanelSeparateLine)
+                e.Graphics.DrawLine(separator, 0, 0, Me.pControl.Width, 0)
+            End Using
         Catch ex As Exception
             Tools.log(ex.ToString)
         End Try
@@ -96,6 +98,7 @@ Public Class tabSearch
                 txtBox.Text = key
             End If
             Dim t As New Threading.Thread(AddressOf _StartSearch)
+            isSearching = True
             t.Start()
         Catch ex As Exception
             Tools.log(ex.ToString)
@@ -110,7 +113,6 @@ Public Class tabSearch
             Dim SearchText As String = txtBox.Text.Trim
             If SearchText <> "" Then
                 'Display loading image
-                isSearching = True
                 Invoke(DoSomething, "show_loading_image", Nothing)
 
                 'Search video urls
@@ -120,10 +122,8 @@ Public Class tabSearch
                 ' quality, duration and last-update filters all set to All.
                 Dim SearchInfo As ApowersoftVideo.SearchInfo = videoSearch.GetSearchResult(ApowersoftVideo.SearchInfo.SearchFrom.YouTube, SearchText, 1, ApowersoftVideo.SearchVideoQualityType.All, ApowersoftVideo.SearchVideoDuration.All, ApowersoftVideo.SearchVideoLastUpdate.All, "", "Music")
 
-                ' A null result or null entry list shows the no-result message. An empty but
-                ' non-null list leaves SearchItems as Nothing, so Do_Something keeps the previous
-                ' results in the panel.
-                If Not SearchInfo Is Nothing AndAlso (Not SearchInfo.Entrys Is Nothing) Then
+                ' A null result or a null or empty entry list shows the no-result message.
+                If Not SearchInfo Is Nothing AndAlso (Not SearchInfo.Entrys Is Nothing) AndAlso SearchInfo.Entrys.Count > 0 Then
                     Dim SearchItems() As ctlSearchItem = Nothing
                     Dim i As Integer = 0
                     For Each de As ApowersoftVideo.SearchInfo.VideoEntry In SearchInfo.Entrys
@@ -152,14 +152,16 @@ Public Class tabSearch
                 Else
                     Invoke(DoSomething, "search_no_result", Nothing)
                 End If
-                ' The hide step below also runs when the text was empty, so onEndSearch can fire
-                ' without a matching onStartSearch.
-                isSearching = False
             End If
+            ' The hide step below also runs when the text was empty, so onEndSearch can fire
+            ' without a matching onStartSearch.
+            isSearching = False
             'Hide loading image
             Invoke(DoSomething, "hide_loading_image", Nothing)
         Catch ex As Exception
             Tools.log(ex.ToString)
+            isSearching = False
+            If IsHandleCreated Then Invoke(DoSomething, "hide_loading_image", Nothing)
         End Try
     End Sub
     Private Delegate Sub delegateDoSomething(ByVal ActionType As String, ByVal Args As Object)

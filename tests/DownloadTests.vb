@@ -34,6 +34,13 @@ Public Class DownloadTests
             Dim kept As Byte() = IO.File.ReadAllBytes(item.DownloadedFullName)
             Assert.InRange(kept.Length, CLng(Math.Ceiling(source.Length * 0.3)), CLng(Math.Ceiling(source.Length * 0.3)) + 4097)
             Assert.Equal(source.Take(kept.Length), kept)
+
+            ' The same video again finds its file name taken by the first one, which stays.
+            Dim again As New ctlDownloadItem(site.Address & "clip.mp4")
+            again.Start()
+            Assert.True(TestEnv.WaitUntil(Function() again.DownloadStatus = DownloadStatus.Error OrElse again.DownloadStatus = DownloadStatus.Complete))
+            Assert.Equal(DownloadStatus.Error, again.DownloadStatus)
+            Assert.Equal(kept, IO.File.ReadAllBytes(item.DownloadedFullName))
         End Using
     End Sub
 

@@ -47,6 +47,14 @@ Public Class PlayerTests
         Assert.True(IO.File.Exists(Path.Combine(folder, "renamed.mp3")))
         Assert.False(IO.File.Exists(Path.Combine(folder, "song.mp3")))
 
+        ' Escape cancels a rename, also once the box has lost the focus.
+        tab.menuRename.PerformClick()
+        item.txtRename.Text = "cancelled"
+        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(item.txtRename, {New KeyEventArgs(Keys.Escape)})
+        item.Focus()
+        Assert.False(item.txtRename.Visible)
+        Assert.True(IO.File.Exists(Path.Combine(folder, "renamed.mp3")))
+
         Config.playlistDeleteConfirm = True
         TestEnv.Answering(Of frmMessageBox)(DialogResult.Yes, Sub() tab.menuDelete.PerformClick(), Sub(box) box.cbDontShow.Checked = True)
         Assert.Empty(tab.pMain.Controls)

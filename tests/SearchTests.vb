@@ -33,6 +33,24 @@ Public Class SearchTests
     End Sub
 
     <Fact>
+    Public Sub ASearchThatFailsEndsAndTheNextSearchRuns()
+        Dim dir As String = TestEnv.Setup()
+        Using site As TestEnv.LocalSite = MakeSite(dir)
+            Dim tab As tabSearch = TestEnv.Host(New tabSearch)
+            Dim ended As Boolean = False
+            AddHandler tab.onEndSearch, Sub() ended = True
+            ApowersoftVideo.ApowersoftVideo.SiteAddress = "http://127.0.0.1:9/"
+            tab.StartSearch("piano")
+            Assert.True(TestEnv.WaitUntil(Function() ended))
+            Assert.Equal(-100, tab.picLoading.Top)
+
+            ApowersoftVideo.ApowersoftVideo.SiteAddress = site.Address
+            tab.StartSearch("piano")
+            Assert.True(TestEnv.WaitUntil(Function() tab.pMain.Controls.Count = 1, 10))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DownloadResolvesAKnownVideoIdAndRefusesAnUnknownOne()
         Dim dir As String = TestEnv.Setup()
         Using site As TestEnv.LocalSite = MakeSite(dir)

@@ -38,7 +38,7 @@ Namespace libZPlay
         End Enum
 
         ''' <summary>
-        ''' Each capability is its own bit from &amp;H1 to &amp;H20, so a capability mask is tested
+        ''' Each capability is its own bit from &amp;H1 to &amp;H40, so a capability mask is tested
         ''' one member at a time with And.
         ''' </summary>
         Public Enum TWaveOutFunctionality As UInteger
@@ -48,7 +48,7 @@ Namespace libZPlay
             supportSeparateLeftRightVolume = &H8
             supportSync = &H10
             supportSampleAccuratePosition = &H20
-            supportDirectSound = &H6
+            supportDirectSound = &H40
         End Enum
 
         ''' <summary>
