@@ -15,7 +15,7 @@ Public Class DownloadTests
             Dim seconds As Double = Val(New MediaInfoWrapper.MediaInfo(item.ConvertedFullName).General(0).PlayTime) / 1000
             Assert.InRange(seconds, 0.5, 3)
             Assert.Contains("MPEG Audio", item.lblSize.Text)
-            Assert.False(IO.File.Exists(item.DownloadedFullName))
+            Assert.True(TestEnv.WaitUntil(Function() Not IO.File.Exists(item.DownloadedFullName)))
         End Using
     End Sub
 
