@@ -5,7 +5,7 @@ Imports System.Xml
 ''' Holds every interface text as a shared property that starts in English and is overwritten when a
 ''' language file is loaded. InitLanguage scans the Lang folder beside the program and fills
 ''' Languages with one LanguageInfo per XML file whose root element has a LangName attribute.
-''' ChangeLanguage passes a FileSafeName to LoadLange, which finds that entry, reads each section's
+''' ChangeLanguage passes a FileSafeName to LoadLanguage, which finds that entry, reads each section's
 ''' attributes in a fixed order into the properties, and then raises onLanguageChanged so that
 ''' listeners can read the new values. InitLanguage must have filled Languages before any change of
 ''' language. The nested Layout class positions and sizes groups of controls, which helps when
@@ -13,13 +13,13 @@ Imports System.Xml
 ''' </summary>
 Class Lang
     ''' <summary>
-    ''' Raised by ChangeLanguage after LoadLange returns, including when the name was not found or
+    ''' Raised by ChangeLanguage after LoadLanguage returns, including when the name was not found or
     ''' loading stopped partway, so handlers may see unchanged or partly updated strings.
     ''' </summary>
     Public Shared Event onLanguageChanged()
     ''' <summary>
     ''' Stays Nothing until InitLanguage accepts at least one file, and grows by one slot for each
-    ''' accepted file. If it is still Nothing, the For Each in LoadLange throws, and LoadLange's own
+    ''' accepted file. If it is still Nothing, the For Each in LoadLanguage throws, and LoadLanguage's own
     ''' Catch reports that error.
     ''' </summary>
     Public Shared Property Languages As LanguageInfo()
@@ -36,7 +36,7 @@ Class Lang
         ''' </summary>
         Public Property ImageFullName As String = ""
         ''' <summary>
-        ''' File name without folder or extension. LoadLange matches the name it receives against
+        ''' File name without folder or extension. LoadLanguage matches the name it receives against
         ''' this value, so callers must pass it exactly as it was scanned.
         ''' </summary>
         Public Property FileSafeName As String = "English"
@@ -109,7 +109,7 @@ Class Lang
         End Try
     End Sub
     ''' <summary>
-    ''' These English defaults remain in effect until LoadLange overwrites them. Because loading
+    ''' These English defaults remain in effect until LoadLanguage overwrites them. Because loading
     ''' stops at the first missing attribute, the properties read before it hold the new language
     ''' and the rest keep their previous values.
     ''' </summary>
@@ -120,17 +120,17 @@ Class Lang
     Public Shared Property commSearching As String = "Searching... Please wait"
     Public Shared Property commNowPlaying As String = "Now playing:"
     ''' <summary>
-    ''' LoadLange stores the [#AppName#] token unchanged, both here and in the loaded text, and
+    ''' LoadLanguage stores the [#AppName#] token unchanged, both here and in the loaded text, and
     ''' never replaces it.
     ''' </summary>
     Public Shared Property commIsStillRunning As String = "The [#AppName#] is still running  ..."
     Public Shared Property commExitConfirm As String = "Are you sure you want to exit?"
     Public Shared Property commInputKeywords As String = "Input keywords of the music..."
-    Public Shared Property commDonntAsk As String = "Don't ask me again"
-    Public Shared Property commDonntShow As String = "Don't show this again"
+    Public Shared Property commDontAsk As String = "Don't ask me again"
+    Public Shared Property commDontShow As String = "Don't show this again"
     Public Shared Property commShare As String = "Share"
     ''' <summary>
-    ''' Keeps a [#Twitter#] token in the text. LoadLange does not substitute it.
+    ''' Keeps a [#Twitter#] token in the text. LoadLanguage does not substitute it.
     ''' </summary>
     Public Shared Property commShareItOn As String = "Share it on [#Twitter#]"
     Public Shared Property commFileInformation As String = "File information"
@@ -140,7 +140,7 @@ Class Lang
     Public Shared Property commCloseActionMinimizeToSystemTray As String = "Minimize to system tray"
     Public Shared Property commCloseActionExitProgram As String = "Exit program"
     Public Shared Property commShowMainWindow As String = "Click here to show main window again"
-    Public Shared Property commRemoveConfim As String = "Are you sure you want to remove it?"
+    Public Shared Property commRemoveConfirm As String = "Are you sure you want to remove it?"
 
     ''' <summary>
     ''' Loaded from the "HowtoTips" attribute of the common section, whose casing differs from this
@@ -185,7 +185,7 @@ Class Lang
     Public Shared Property btnAddLocalMusic As String = "Add local music"
     Public Shared Property btnAddFolder As String = "Add folder"
     ''' <summary>
-    ''' LoadLange appends "..." to the loaded AddFolder and AddFiles texts, while these two defaults
+    ''' LoadLanguage appends "..." to the loaded AddFolder and AddFiles texts, while these two defaults
     ''' have no such ending.
     ''' </summary>
     Public Shared Property btnAddFiles As String = "Add files"
@@ -233,7 +233,7 @@ Class Lang
     'Register 
     Public Shared Property registerUnRegister As String = "Unregistered"
     ''' <summary>
-    ''' Never read from the register section: LoadLange copies btnRegister into it.
+    ''' Never read from the register section: LoadLanguage copies btnRegister into it.
     ''' </summary>
     Public Shared Property registerRegister As String = "Register"
     Public Shared Property registerBenefits As String = "Purchase now and get these benefits:"
@@ -248,13 +248,13 @@ Class Lang
     Public Shared Property registerRegistrationCode As String = "Registration Code"
     Public Shared Property registerChangeLicense As String = "Change license code"
     ''' <summary>
-    ''' Keeps a [#...#] token that LoadLange does not replace.
+    ''' Keeps a [#...#] token that LoadLanguage does not replace.
     ''' </summary>
-    Public Shared Property registerRegistredFor As String = "Registered for [#email@email.com#]"
+    Public Shared Property registerRegisteredFor As String = "Registered for [#email@email.com#]"
     Public Shared Property registerTechnicalSupport As String = "Technical support"
     ''' <summary>
     ''' This default contains a real line break. The loaded value gets one only where the file
-    ''' writes [#NewLine#], because LoadLange replaces that token for this string alone.
+    ''' writes [#NewLine#], because LoadLanguage replaces that token for this string alone.
     ''' </summary>
     Public Shared Property registerInvalidEmail As String = "Invalid Email address!" & vbCrLf & "Please make sure you enter a correct E-mail address."
     Public Shared Property registerInvalidCode As String = "Invalid registeration code!"
@@ -263,13 +263,13 @@ Class Lang
     Public Shared Property registerLimitations1 As String = "1, You can download only one piece of music at the same time."
     Public Shared Property registerLimitations2 As String = "2, You can only record 3 minutes audio and music."
     Public Shared Property registerLimitations3 As String = "3, Pop up trial version reminder and wait 5 seconds."
-    Public Shared Property registerLearMore As String = "Learn more about it"
+    Public Shared Property registerLearnMore As String = "Learn more about it"
 
     ' Update
     Public Shared Property updateNewVersion As String = "A new version of [#AppName#] is available.[#NewLine#]Do you want to upgrade now?"
     ''' <summary>
     ''' The update texts come from the update section. The [#NewLine#] and [#AppName#] tokens in
-    ''' updateNewVersion are left unreplaced by LoadLange.
+    ''' updateNewVersion are left unreplaced by LoadLanguage.
     ''' </summary>
     Public Shared Property updateLatestVersion As String = "You are using the latest version!"
 
@@ -295,7 +295,7 @@ Class Lang
     Public Shared Property video2mp3Encoder As String = "Encoder"
     Public Shared Property video2mp3Bitrate As String = "Bit rate"
     ''' <summary>
-    ''' Tab captions, which are the first section LoadLange reads.
+    ''' Tab captions, which are the first section LoadLanguage reads.
     ''' </summary>
     Public Shared Property tabSearch As String = "Search"
     Public Shared Property tabDownload As String = "Download"
@@ -307,7 +307,7 @@ Class Lang
     ''' the load, so everything read before it keeps the new text. A name with no matching file
     ''' returns quietly and changes nothing.
     ''' </summary>
-    Private Shared Sub LoadLange(LangName As String)
+    Private Shared Sub LoadLanguage(LangName As String)
         Try
             Dim doc As New XmlDocument
             ' Keeps the loader from fetching external DTDs or entities named in the language file.
@@ -344,7 +344,7 @@ Class Lang
             xn = doc.SelectSingleNode("/Zenvitor/common")
             With xn
                 ' Some attribute names differ from the property names: NoMusic feeds
-                ' commSearchNoMusic and RemoveConfirm feeds commRemoveConfim.
+                ' commSearchNoMusic.
                 commOutput = .Attributes("Output").Value.Trim()
                 commCompleted = .Attributes("Completed").Value.Trim()
                 commSpeed = .Attributes("Speed").Value.Trim()
@@ -355,7 +355,7 @@ Class Lang
                 commNowPlaying = .Attributes("NowPlaying").Value.Trim()
                 commIsStillRunning = .Attributes("IsStillRunning").Value.Trim()
                 commExitConfirm = .Attributes("ExitConfirm").Value.Trim()
-                commDonntAsk = .Attributes("DonntAsk").Value.Trim()
+                commDontAsk = .Attributes("DonntAsk").Value.Trim()
                 commShare = .Attributes("Share").Value.Trim()
                 commShareItOn = .Attributes("ShareItOn").Value.Trim()
                 commFileInformation = .Attributes("FileInformation").Value.Trim()
@@ -365,11 +365,11 @@ Class Lang
                 commCloseActionMinimizeToSystemTray = .Attributes("CloseActionMinimizeToSystemTray").Value.Trim()
                 commCloseActionExitProgram = .Attributes("CloseActionExitProgram").Value.Trim()
                 commShowMainWindow = .Attributes("ShowMainWindow").Value.Trim()
-                commRemoveConfim = .Attributes("RemoveConfirm").Value.Trim()
+                commRemoveConfirm = .Attributes("RemoveConfirm").Value.Trim()
                 ' The attribute name's casing, "HowtoTips", must match the file exactly, because
                 ' XML attribute names are case-sensitive.
                 commHowToTips = .Attributes("HowtoTips").Value.Trim()
-                commDonntShow = .Attributes("DonntShow").Value.Trim()
+                commDontShow = .Attributes("DonntShow").Value.Trim()
             End With
 
 
@@ -474,9 +474,9 @@ Class Lang
                 registerEmailAddress = .Attributes("EmailAddress").Value.Trim()
                 registerRegistrationCode = .Attributes("RegistrationCode").Value.Trim()
                 registerChangeLicense = .Attributes("ChangeLicense").Value.Trim()
-                registerRegistredFor = .Attributes("RegistredFor").Value.Trim()
+                registerRegisteredFor = .Attributes("RegistredFor").Value.Trim()
                 registerTechnicalSupport = .Attributes("TechnicalSupport").Value.Trim()
-                ' The only string in which LoadLange turns [#NewLine#] into a real line break.
+                ' The only string in which LoadLanguage turns [#NewLine#] into a real line break.
                 registerInvalidEmail = .Attributes("InvalidEmail").Value.Trim().Replace("[#NewLine#]", vbNewLine)
                 registerInvalidCode = .Attributes("InvalidCode").Value.Trim()
                 registerTrialVersionReminder = .Attributes("TrialVersionReminder").Value.Trim()
@@ -485,7 +485,7 @@ Class Lang
                 registerLimitations2 = .Attributes("Limitations2").Value.Trim()
                 registerLimitations3 = .Attributes("Limitations3").Value.Trim()
                 ' Read from the "LearMore" attribute, so the file must use that same spelling.
-                registerLearMore = .Attributes("LearMore").Value.Trim()
+                registerLearnMore = .Attributes("LearMore").Value.Trim()
             End With
 
             'Reading update language strings.
@@ -527,7 +527,7 @@ Class Lang
     ''' </summary>
     Public Shared Sub ChangeLanguage(LangName As String)
         Try
-            LoadLange(LangName)
+            LoadLanguage(LangName)
             RaiseEvent onLanguageChanged()
         Catch ex As Exception
             Tools.messageBox.showErrorMessagebox(ex.ToString(), Nothing, False)
@@ -536,27 +536,25 @@ Class Lang
     'Layout functions.
     Public Class Layout
         ''' <summary>
-        ''' Used only by the first w overload. The two right-align methods use their own local value
-        ''' of 5.
+        ''' The gap between items in the two right-align methods and the first LayoutInRow overload.
         ''' </summary>
         Private Shared space As Integer = 5
         ''' <summary>
-        ''' Puts item1's right edge flush with the right edge of RefferItem, then places each
+        ''' Puts item1's right edge flush with the right edge of ReferenceItem, then places each
         ''' further item to the left of the one before it with a 5-pixel gap. Only Left changes.
-        ''' Example: RefferItem.Left = 100 and Width = 200, item1.Width = 80 gives item1.Left = 220;
+        ''' Example: ReferenceItem.Left = 100 and Width = 200, item1.Width = 80 gives item1.Left = 220;
         ''' item2.Width = 60 gives item2.Left = 155. The chain stops at the first Nothing.
         ''' </summary>
-        Public Shared Sub Align2Right(ByVal RefferItem As Windows.Forms.Control, ByVal item1 As Windows.Forms.Control, Optional item2 As Windows.Forms.Control = Nothing, Optional item3 As Windows.Forms.Control = Nothing, Optional item4 As Windows.Forms.Control = Nothing, Optional item5 As Windows.Forms.Control = Nothing)
-            Dim _space As Integer = 5
-            item1.Left = RefferItem.Left + RefferItem.Width - item1.Width
+        Public Shared Sub Align2Right(ByVal ReferenceItem As Windows.Forms.Control, ByVal item1 As Windows.Forms.Control, Optional item2 As Windows.Forms.Control = Nothing, Optional item3 As Windows.Forms.Control = Nothing, Optional item4 As Windows.Forms.Control = Nothing, Optional item5 As Windows.Forms.Control = Nothing)
+            item1.Left = ReferenceItem.Left + ReferenceItem.Width - item1.Width
             If Not item2 Is Nothing Then
-                item2.Left = item1.Left - item2.Width - _space
+                item2.Left = item1.Left - item2.Width - space
                 If Not item3 Is Nothing Then
-                    item3.Left = item2.Left - item3.Width - _space
+                    item3.Left = item2.Left - item3.Width - space
                     If Not item4 Is Nothing Then
-                        item4.Left = item3.Left - item4.Width - _space
+                        item4.Left = item3.Left - item4.Width - space
                         If Not item5 Is Nothing Then
-                            item5.Left = item4.Left - item5.Width - _space
+                            item5.Left = item4.Left - item5.Width - space
                         End If
                     End If
                 End If
@@ -568,20 +566,19 @@ Class Lang
         ''' and item1.Width 75 give item1.Left = 410; item2.Width 50 gives item2.Left = 355. Any
         ''' item after the first Nothing is ignored.
         ''' </summary>
-        Public Shared Sub Align2RightWindow(ByVal RefferWindow As Windows.Forms.Form, ByVal item1 As Windows.Forms.Control, Optional item2 As Windows.Forms.Control = Nothing, Optional item3 As Windows.Forms.Control = Nothing, Optional item4 As Windows.Forms.Control = Nothing, Optional item5 As Windows.Forms.Control = Nothing)
-            Dim _space As Integer = 5
-            item1.Left = RefferWindow.Width - item1.Width - 15
+        Public Shared Sub Align2RightWindow(ByVal ReferenceWindow As Windows.Forms.Form, ByVal item1 As Windows.Forms.Control, Optional item2 As Windows.Forms.Control = Nothing, Optional item3 As Windows.Forms.Control = Nothing, Optional item4 As Windows.Forms.Control = Nothing, Optional item5 As Windows.Forms.Control = Nothing)
+            item1.Left = ReferenceWindow.Width - item1.Width - 15
             If Not item2 Is Nothing Then
-                item2.Left = item1.Left - item2.Width - _space
+                item2.Left = item1.Left - item2.Width - space
                 item2.Top = item1.Top
                 If Not item3 Is Nothing Then
-                    item3.Left = item2.Left - item3.Width - _space
+                    item3.Left = item2.Left - item3.Width - space
                     item3.Top = item1.Top
                     If Not item4 Is Nothing Then
-                        item4.Left = item3.Left - item4.Width - _space
+                        item4.Left = item3.Left - item4.Width - space
                         item4.Top = item1.Top
                         If Not item5 Is Nothing Then
-                            item5.Left = item4.Left - item5.Width - _space
+                            item5.Left = item4.Left - item5.Width - space
                             item5.Top = item1.Top
                         End If
                     End If
@@ -664,7 +661,7 @@ Class Lang
         ''' item2.Left = 65; with item2.Width 40, item3.Left becomes 110. Top and Width are
         ''' untouched, and the chain stops at the first Nothing.
         ''' </summary>
-        Public Shared Sub w(ByVal item1 As Windows.Forms.Control, ByVal item2 As Windows.Forms.Control, Optional item3 As Windows.Forms.Control = Nothing, Optional item4 As Windows.Forms.Control = Nothing, Optional item5 As Windows.Forms.Control = Nothing, Optional item6 As Windows.Forms.Control = Nothing, Optional item7 As Windows.Forms.Control = Nothing)
+        Public Shared Sub LayoutInRow(ByVal item1 As Windows.Forms.Control, ByVal item2 As Windows.Forms.Control, Optional item3 As Windows.Forms.Control = Nothing, Optional item4 As Windows.Forms.Control = Nothing, Optional item5 As Windows.Forms.Control = Nothing, Optional item6 As Windows.Forms.Control = Nothing, Optional item7 As Windows.Forms.Control = Nothing)
             item2.Left = item1.Left + item1.Width + space
             If Not item3 Is Nothing Then
                 item3.Left = item2.Left + item2.Width + space
@@ -687,7 +684,7 @@ Class Lang
         ''' items. A distance of 0 places the items edge to edge, and a negative distance makes them
         ''' overlap. Example: distance 8, item1.Left 0 and Width 30 give item2.Left = 38.
         ''' </summary>
-        Public Shared Sub w(ByVal distance As Integer, ByVal item1 As Windows.Forms.Control, ByVal item2 As Windows.Forms.Control, Optional item3 As Windows.Forms.Control = Nothing, Optional item4 As Windows.Forms.Control = Nothing, Optional item5 As Windows.Forms.Control = Nothing, Optional item6 As Windows.Forms.Control = Nothing)
+        Public Shared Sub LayoutInRow(ByVal distance As Integer, ByVal item1 As Windows.Forms.Control, ByVal item2 As Windows.Forms.Control, Optional item3 As Windows.Forms.Control = Nothing, Optional item4 As Windows.Forms.Control = Nothing, Optional item5 As Windows.Forms.Control = Nothing, Optional item6 As Windows.Forms.Control = Nothing)
             item2.Left = item1.Left + item1.Width + distance
             If Not item3 Is Nothing Then
                 item3.Left = item2.Left + item2.Width + distance

@@ -34,7 +34,7 @@ Public Class frmAbout
         ElseIf Reg.License.IsGiveawayLicense("") OrElse Reg.License.IsPublicLicense("") Then
             lblReg.Visible = False
         Else
-            lblReg.Text = Lang.registerRegistredFor.Replace("[#email@email.com#]", Reg.UserEmail)
+            lblReg.Text = Lang.registerRegisteredFor.Replace("[#email@email.com#]", Reg.UserEmail)
         End If
     End Sub
 

@@ -10,7 +10,7 @@ Public Class frmAds
         cmWindow.Text = Me.Text
         Me.Icon = My.Resources.logo
         btnClose.Text = Lang.btnClose
-        cbDontShow.Text = Lang.commDonntShow
+        cbDontShow.Text = Lang.commDontShow
         Lang.Layout.Align2RightWindow(Me, btnClose, Nothing, Nothing, Nothing, Nothing)
     End Sub
 

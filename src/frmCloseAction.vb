@@ -16,7 +16,7 @@ Public Class frmCloseAction
         Me.cmWindow.Text = Me.Text
         rbMinimize.Text = Lang.commCloseActionMinimizeToSystemTray
         rbExit.Text = Lang.commCloseActionExitProgram
-        cbDontAskMe.Text = Lang.commDonntAsk
+        cbDontAskMe.Text = Lang.commDontAsk
         btnCancel.Text = Lang.btnCancel
         btnOK.Text = Lang.btnOK
 

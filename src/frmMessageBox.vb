@@ -14,7 +14,7 @@ Public Class frmMessageBox
         Me.btnYes.Text = Lang.btnYes
         Me.btnNo.Text = Lang.btnNo
         Me.btnOK.Text = Lang.btnOK
-        Me.cbDontShow.Text = Lang.commDonntAsk
+        Me.cbDontShow.Text = Lang.commDontAsk
         ' reposition controls
         Lang.Layout.Align2RightWindow(Me, Me.btnNo, Me.btnYes, Nothing, Nothing, Nothing)
         ' btnOK is aligned on its own because no style shows it together with Yes and No.

@@ -16,7 +16,7 @@ Public Class frmProfileSettings
         Me.lblBitrate.Text = Lang.video2mp3Bitrate & ":"
         Me.btnCancel.Text = Lang.btnCancel
         Me.btnOK.Text = Lang.btnOK
-        Me.cbDontAskMe.Text = Lang.commDonntAsk
+        Me.cbDontAskMe.Text = Lang.commDontAsk
         Me.cbDontDeleteVideo.Text = Lang.video2mp3DeleteVideo
         Lang.Layout.Align2RightWindow(Me, Me.btnCancel, Me.btnOK, Nothing, Nothing, Nothing)
     End Sub

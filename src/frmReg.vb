@@ -80,7 +80,7 @@ Public Class frmReg
         Try
             ' Replaces the placeholder token in the translated text with the registered e-mail. If
             ' the token is missing, the text is shown unchanged.
-            lblRegInfo.Text = Lang.registerRegistredFor.Replace("[#email@email.com#]", Reg.UserEmail)
+            lblRegInfo.Text = Lang.registerRegisteredFor.Replace("[#email@email.com#]", Reg.UserEmail)
             gRegistred.Visible = True
             gUnregistred.Visible = False
             btnReg.Visible = False

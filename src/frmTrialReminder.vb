@@ -39,7 +39,7 @@ Public Class frmTrialReminder
         End If
 
         ' layout the location of controls on this form
-        Lang.Layout.w(Me.lblTechnicalSupport, Me.llsupportEmail, Nothing, Nothing, Nothing, Nothing, Nothing)
+        Lang.Layout.LayoutInRow(Me.lblTechnicalSupport, Me.llsupportEmail, Nothing, Nothing, Nothing, Nothing, Nothing)
         ' Runs after all texts and widths are set, so the buttons are placed from their final
         ' sizes.
         Lang.Layout.Align2RightWindow(Me, btnLater, btnOrder, btnReg, Nothing, Nothing)

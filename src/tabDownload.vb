@@ -181,7 +181,7 @@ Public Class tabDownload
                     ' box was ticked, downloadDeleteConfirm becomes False and later deletes skip
                     ' the question.
                     If Config.downloadDeleteConfirm Then
-                        If messageBox.showQueryMessagebox(Lang.commRemoveConfim, frmMain, True) = Windows.Forms.DialogResult.Yes Then
+                        If messageBox.showQueryMessagebox(Lang.commRemoveConfirm, frmMain, True) = Windows.Forms.DialogResult.Yes Then
                             Config.downloadDeleteConfirm = messageBox.MessageBoxChecked = False
                             _deleteFromDisk()
                         End If

@@ -234,7 +234,7 @@ Public Class tabPlaylist
             Try
                 If selectedItems IsNot Nothing Then
                     If Config.playlistDeleteConfirm Then
-                        If Tools.messageBox.showQueryMessagebox(Lang.commRemoveConfim, frmMain, True) = Windows.Forms.DialogResult.Yes Then
+                        If Tools.messageBox.showQueryMessagebox(Lang.commRemoveConfirm, frmMain, True) = Windows.Forms.DialogResult.Yes Then
                             Config.playlistDeleteConfirm = Not Tools.messageBox.MessageBoxChecked
                             _DeleteFromDisk()
                         End If
@@ -587,7 +587,7 @@ Public Class tabPlaylist
             menuAddFiles.Text = Lang.btnAddFiles
             menuAddFolder.Text = Lang.btnAddFolder
             menuClearAll.Text = Lang.menuClearAll
-            Lang.Layout.w(btnAdd, llAddLocalMusic, Nothing, Nothing, Nothing, Nothing, Nothing)
+            Lang.Layout.LayoutInRow(btnAdd, llAddLocalMusic, Nothing, Nothing, Nothing, Nothing, Nothing)
         Catch ex As Exception
             log(ex.ToString)
         End Try
