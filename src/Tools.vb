@@ -59,7 +59,7 @@ Public Module Tools
         Return ""
     End Function
 
-    Public Sub writeStringToile(ByVal file As String, ByVal text As String)
+    Public Sub writeStringToFile(ByVal file As String, ByVal text As String)
         IO.File.WriteAllText(file, text)
     End Sub
 

@@ -49,7 +49,7 @@ Public Class frmLog
         Try
             ' The log file is emptied first, so if that write throws, the shown text is kept and
             ' the error is ignored.
-            Tools.writeStringToile(Config.fileLog, "")
+            Tools.writeStringToFile(Config.fileLog, "")
             rtbLog.Clear()
         Catch ex As Exception
         End Try
