@@ -26,8 +26,8 @@ Partial Class commWindow
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.picBottomLine = New System.Windows.Forms.PictureBox()
-        Me.pMianRight = New System.Windows.Forms.Panel()
-        Me.pMianLeft = New System.Windows.Forms.Panel()
+        Me.pMainRight = New System.Windows.Forms.Panel()
+        Me.pMainLeft = New System.Windows.Forms.Panel()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.pBottomLoop = New System.Windows.Forms.Panel()
         Me.pBottomRight = New System.Windows.Forms.PictureBox()
@@ -55,8 +55,8 @@ Partial Class commWindow
         'Panel3
         '
         Me.Panel3.Controls.Add(Me.Panel1)
-        Me.Panel3.Controls.Add(Me.pMianRight)
-        Me.Panel3.Controls.Add(Me.pMianLeft)
+        Me.Panel3.Controls.Add(Me.pMainRight)
+        Me.Panel3.Controls.Add(Me.pMainLeft)
         Me.Panel3.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel3.Location = New System.Drawing.Point(0, 46)
         Me.Panel3.Name = "Panel3"
@@ -85,23 +85,23 @@ Partial Class commWindow
         Me.picBottomLine.TabIndex = 128
         Me.picBottomLine.TabStop = False
         '
-        'pMianRight
+        'pMainRight
         '
-        Me.pMianRight.BackgroundImage = My.Resources.Resources.main_bg_right
-        Me.pMianRight.Dock = System.Windows.Forms.DockStyle.Right
-        Me.pMianRight.Location = New System.Drawing.Point(382, 0)
-        Me.pMianRight.Name = "pMianRight"
-        Me.pMianRight.Size = New System.Drawing.Size(7, 314)
-        Me.pMianRight.TabIndex = 4
+        Me.pMainRight.BackgroundImage = My.Resources.Resources.main_bg_right
+        Me.pMainRight.Dock = System.Windows.Forms.DockStyle.Right
+        Me.pMainRight.Location = New System.Drawing.Point(382, 0)
+        Me.pMainRight.Name = "pMainRight"
+        Me.pMainRight.Size = New System.Drawing.Size(7, 314)
+        Me.pMainRight.TabIndex = 4
         '
-        'pMianLeft
+        'pMainLeft
         '
-        Me.pMianLeft.BackgroundImage = My.Resources.Resources.main_bg_left
-        Me.pMianLeft.Dock = System.Windows.Forms.DockStyle.Left
-        Me.pMianLeft.Location = New System.Drawing.Point(0, 0)
-        Me.pMianLeft.Name = "pMianLeft"
-        Me.pMianLeft.Size = New System.Drawing.Size(7, 314)
-        Me.pMianLeft.TabIndex = 3
+        Me.pMainLeft.BackgroundImage = My.Resources.Resources.main_bg_left
+        Me.pMainLeft.Dock = System.Windows.Forms.DockStyle.Left
+        Me.pMainLeft.Location = New System.Drawing.Point(0, 0)
+        Me.pMainLeft.Name = "pMainLeft"
+        Me.pMainLeft.Size = New System.Drawing.Size(7, 314)
+        Me.pMainLeft.TabIndex = 3
         '
         'Panel2
         '
@@ -254,8 +254,8 @@ Partial Class commWindow
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents lblTitle As System.Windows.Forms.Label
-    Friend WithEvents pMianLeft As System.Windows.Forms.Panel
-    Friend WithEvents pMianRight As System.Windows.Forms.Panel
+    Friend WithEvents pMainLeft As System.Windows.Forms.Panel
+    Friend WithEvents pMainRight As System.Windows.Forms.Panel
     Friend WithEvents pBottomLoop As System.Windows.Forms.Panel
     Friend WithEvents pBottomRight As System.Windows.Forms.PictureBox
     Friend WithEvents pBottomLeft As System.Windows.Forms.PictureBox

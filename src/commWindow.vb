@@ -25,8 +25,8 @@ Public Class commWindow
         pTopLoop.BackgroundImage = My.Resources.commWindow_Loop
         pTopRight.BackgroundImage = My.Resources.commWindow_Right
 
-        pMianLeft.BackgroundImage = My.Resources.main_bg_left
-        pMianRight.BackgroundImage = My.Resources.main_bg_right
+        pMainLeft.BackgroundImage = My.Resources.main_bg_left
+        pMainRight.BackgroundImage = My.Resources.main_bg_right
         picBottomLine.Image = My.Resources.line
 
         pBottomLeft.Image = My.Resources.bottom_bg_left
@@ -183,46 +183,43 @@ Public Overrides Property Text() As String
         Try
             Select Case m.Msg
                 Case WM_NCHITTEST
-                    If True Then
-                        ' The low 16 bits of LParam give the screen X and the next 16 give Y, both
-                        ' signed, as they are left of or above the primary monitor. PointToClient
-                        ' then makes them relative to this control.
-                        Dim p As Point = New Point(CInt(m.LParam.ToInt64() << 48 >> 48), _
-                            CInt(m.LParam.ToInt64() << 32 >> 48))
-                        p = Me.PointToClient(p)
-                        ' A maximized form keeps the default answer, so its edges offer no
-                        ' resizing.
-                        If Me.form.WindowState <> FormWindowState.Maximized Then
-                            ' Points within space pixels of an edge become border codes. With a
-                            ' 389x374 client area, (385,370) meets X>=379 and Y>=364, which gives
-                            ' HTBOTTOMRIGHT.
-                            If p.X <= space Then
-                                If p.Y <= space Then
-                                    m.Result = CType(HTTOPLEFT, IntPtr)
-                                ElseIf p.Y >= (Me.ClientSize.Height - space) Then
-                                    m.Result = CType(HTBOTTOMLEFT, IntPtr)
-                                Else
-                                    m.Result = CType(HTLEFT, IntPtr)
-                                End If
-                            ElseIf p.X >= (Me.ClientSize.Width - space) Then
-                                If p.Y <= space Then
-                                    m.Result = CType(HTTOPRIGHT, IntPtr)
-                                ElseIf p.Y >= (Me.ClientSize.Height - space) Then
-                                    m.Result = CType(HTBOTTOMRIGHT, IntPtr)
-                                Else
-                                    m.Result = CType(HTRIGHT, IntPtr)
-                                End If
+                    ' The low 16 bits of LParam give the screen X and the next 16 give Y, both
+                    ' signed, as they are left of or above the primary monitor. PointToClient
+                    ' then makes them relative to this control.
+                    Dim p As Point = New Point(CInt(m.LParam.ToInt64() << 48 >> 48), _
+                        CInt(m.LParam.ToInt64() << 32 >> 48))
+                    p = Me.PointToClient(p)
+                    ' A maximized form keeps the default answer, so its edges offer no
+                    ' resizing.
+                    If Me.form.WindowState <> FormWindowState.Maximized Then
+                        ' Points within space pixels of an edge become border codes. With a
+                        ' 389x374 client area, (385,370) meets X>=379 and Y>=364, which gives
+                        ' HTBOTTOMRIGHT.
+                        If p.X <= space Then
+                            If p.Y <= space Then
+                                m.Result = CType(HTTOPLEFT, IntPtr)
+                            ElseIf p.Y >= (Me.ClientSize.Height - space) Then
+                                m.Result = CType(HTBOTTOMLEFT, IntPtr)
                             Else
-                                ' Points in the middle band that are not near the top or bottom
-                                ' keep the base result.
-                                If p.Y <= space Then
-                                    m.Result = CType(HTTOP, IntPtr)
-                                ElseIf p.Y >= (Me.ClientSize.Height - space) Then
-                                    m.Result = CType(HTBOTTOM, IntPtr)
-                                End If
+                                m.Result = CType(HTLEFT, IntPtr)
+                            End If
+                        ElseIf p.X >= (Me.ClientSize.Width - space) Then
+                            If p.Y <= space Then
+                                m.Result = CType(HTTOPRIGHT, IntPtr)
+                            ElseIf p.Y >= (Me.ClientSize.Height - space) Then
+                                m.Result = CType(HTBOTTOMRIGHT, IntPtr)
+                            Else
+                                m.Result = CType(HTRIGHT, IntPtr)
+                            End If
+                        Else
+                            ' Points in the middle band that are not near the top or bottom
+                            ' keep the base result.
+                            If p.Y <= space Then
+                                m.Result = CType(HTTOP, IntPtr)
+                            ElseIf p.Y >= (Me.ClientSize.Height - space) Then
+                                m.Result = CType(HTBOTTOM, IntPtr)
                             End If
                         End If
-                    Else
                     End If
             End Select
         Catch exp As Exception

@@ -25,8 +25,8 @@ Partial Class mainWindow
         Me.components = New System.ComponentModel.Container
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(mainWindow))
         Me.pMain = New System.Windows.Forms.Panel
-        Me.pMianLeft = New System.Windows.Forms.Panel
-        Me.pMianRight = New System.Windows.Forms.Panel
+        Me.pMainLeft = New System.Windows.Forms.Panel
+        Me.pMainRight = New System.Windows.Forms.Panel
         Me.Panel_Bottom = New System.Windows.Forms.Panel
         Me.pBottomLoop = New System.Windows.Forms.Panel
         Me.pBottomRight = New System.Windows.Forms.PictureBox
@@ -79,33 +79,33 @@ Partial Class mainWindow
         'pMain
         '
         Me.pMain.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(227, Byte), Integer), CType(CType(227, Byte), Integer))
-        Me.pMain.Controls.Add(Me.pMianLeft)
-        Me.pMain.Controls.Add(Me.pMianRight)
+        Me.pMain.Controls.Add(Me.pMainLeft)
+        Me.pMain.Controls.Add(Me.pMainRight)
         Me.pMain.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pMain.Location = New System.Drawing.Point(0, 59)
         Me.pMain.Name = "pMain"
         Me.pMain.Size = New System.Drawing.Size(740, 602)
         Me.pMain.TabIndex = 3
         '
-        'pMianLeft
+        'pMainLeft
         '
-        Me.pMianLeft.BackgroundImage = My.Resources.Resources.main_bg_left
-        Me.pMianLeft.Cursor = System.Windows.Forms.Cursors.SizeWE
-        Me.pMianLeft.Dock = System.Windows.Forms.DockStyle.Left
-        Me.pMianLeft.Location = New System.Drawing.Point(0, 0)
-        Me.pMianLeft.Name = "pMianLeft"
-        Me.pMianLeft.Size = New System.Drawing.Size(7, 602)
-        Me.pMianLeft.TabIndex = 2
+        Me.pMainLeft.BackgroundImage = My.Resources.Resources.main_bg_left
+        Me.pMainLeft.Cursor = System.Windows.Forms.Cursors.SizeWE
+        Me.pMainLeft.Dock = System.Windows.Forms.DockStyle.Left
+        Me.pMainLeft.Location = New System.Drawing.Point(0, 0)
+        Me.pMainLeft.Name = "pMainLeft"
+        Me.pMainLeft.Size = New System.Drawing.Size(7, 602)
+        Me.pMainLeft.TabIndex = 2
         '
-        'pMianRight
+        'pMainRight
         '
-        Me.pMianRight.BackgroundImage = My.Resources.Resources.main_bg_right
-        Me.pMianRight.Cursor = System.Windows.Forms.Cursors.SizeWE
-        Me.pMianRight.Dock = System.Windows.Forms.DockStyle.Right
-        Me.pMianRight.Location = New System.Drawing.Point(733, 0)
-        Me.pMianRight.Name = "pMianRight"
-        Me.pMianRight.Size = New System.Drawing.Size(7, 602)
-        Me.pMianRight.TabIndex = 1
+        Me.pMainRight.BackgroundImage = My.Resources.Resources.main_bg_right
+        Me.pMainRight.Cursor = System.Windows.Forms.Cursors.SizeWE
+        Me.pMainRight.Dock = System.Windows.Forms.DockStyle.Right
+        Me.pMainRight.Location = New System.Drawing.Point(733, 0)
+        Me.pMainRight.Name = "pMainRight"
+        Me.pMainRight.Size = New System.Drawing.Size(7, 602)
+        Me.pMainRight.TabIndex = 1
         '
         'Panel_Bottom
         '
@@ -430,8 +430,8 @@ Partial Class mainWindow
     Friend WithEvents btnOptions As System.Windows.Forms.PictureBox
     Friend WithEvents btnMin As System.Windows.Forms.PictureBox
     Friend WithEvents pTopRight As System.Windows.Forms.Panel
-    Friend WithEvents pMianLeft As System.Windows.Forms.Panel
-    Friend WithEvents pMianRight As System.Windows.Forms.Panel
+    Friend WithEvents pMainLeft As System.Windows.Forms.Panel
+    Friend WithEvents pMainRight As System.Windows.Forms.Panel
     Friend WithEvents cmsHelp As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents menuRegister As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator

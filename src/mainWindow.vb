@@ -107,16 +107,16 @@ Public Class mainWindow
 
         ' The buttons and separators are listed from right to left. The loop lines each one up
         ' flush against the left edge of the one before it, all along the top.
-        Dim switchtoConts As Control() = {btnHelp, line2, btnShare, line1, btnOptions}
+        Dim topControls As Control() = {btnHelp, line2, btnShare, line1, btnOptions}
 
         'Adjust Position of Buttons
-        For i As Integer = 0 To switchtoConts.Length - 1
-            switchtoConts(i).Top = 0
+        For i As Integer = 0 To topControls.Length - 1
+            topControls(i).Top = 0
             If i > 0 Then
                 ' With the designer sizes, btnHelp stays at 335 (width 39). line2 goes to 335 - 1
                 ' = 334, btnShare to 334 - 39 = 295, line1 to 295 - 1 = 294 and btnOptions to 294
                 ' - 42 = 252.
-                switchtoConts(i).Left = switchtoConts(i - 1).Left - switchtoConts(i).Width
+                topControls(i).Left = topControls(i - 1).Left - topControls(i).Width
             End If
         Next
 
@@ -125,8 +125,8 @@ Public Class mainWindow
         pTopLoop.BackgroundImage = My.Resources.topbg_loop
         pTopRight.BackgroundImage = My.Resources.topbg_right
 
-        pMianLeft.BackgroundImage = My.Resources.main_bg_left
-        pMianRight.BackgroundImage = My.Resources.main_bg_right
+        pMainLeft.BackgroundImage = My.Resources.main_bg_left
+        pMainRight.BackgroundImage = My.Resources.main_bg_right
 
         pBottomLeft.Image = My.Resources.bottom_bg_left
         pBottomLoop.BackgroundImage = My.Resources.bottom_bg_loop
@@ -478,9 +478,9 @@ Public Class mainWindow
     ''' WM_SYSCOMMAND with the size code of that side (61446, 61442 or 61448) to the host form. That
     ''' hands the rest of the drag to the system.
     ''' </summary>
-    Private Sub btnResize_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pBottomLoop.MouseDown, pMianRight.MouseDown, pBottomRight.MouseDown
+    Private Sub btnResize_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pBottomLoop.MouseDown, pMainRight.MouseDown, pBottomRight.MouseDown
         ReleaseCapture()
-        SendMessage(form.Handle, WM_SYSCOMMAND, If(sender Is pBottomLoop, 61446, If(sender Is pMianRight, 61442, 61448)), 0)
+        SendMessage(form.Handle, WM_SYSCOMMAND, If(sender Is pBottomLoop, 61446, If(sender Is pMainRight, 61442, 61448)), 0)
     End Sub
 
     ''' <summary>
@@ -495,42 +495,40 @@ Public Class mainWindow
         Try
             Select Case m.Msg
                 Case WM_NCHITTEST
-                    If True Then
-                        ' LParam packs the screen x in its low 16 bits and y in its high 16 bits,
-                        ' both signed, as they are left of or above the primary monitor.
-                        ' PointToClient then makes the point relative to this control.
-                        Dim pos As Point = New Point(CInt(m.LParam.ToInt64() << 48 >> 48), CInt(m.LParam.ToInt64() << 32 >> 48))
-                        pos = Me.PointToClient(pos)
-                        ' When the form is maximized no border codes are returned, so its edges
-                        ' cannot be grabbed.
-                        If Not form.WindowState = FormWindowState.Maximized Then
-                            ' For a client size of 740 by 675 and a space of 10, point (5, 670)
-                            ' has X <= 10 and Y >= 665, so it returns HTBOTTOMLEFT. Point (300, 5)
-                            ' returns HTTOP.
-                            If pos.X <= space Then
-                                If pos.Y <= space Then
-                                    m.Result = HTTOPLEFT
-                                ElseIf pos.Y >= (Me.ClientSize.Height - space) Then
-                                    m.Result = HTBOTTOMLEFT
-                                Else
-                                    m.Result = HTLEFT
-                                End If
-                            ElseIf pos.X >= (Me.ClientSize.Width - space) Then
-                                If pos.Y <= space Then
-                                    m.Result = HTTOPRIGHT
-                                ElseIf pos.Y >= (Me.ClientSize.Height - space) Then
-                                    m.Result = HTBOTTOMRIGHT
-                                Else
-                                    m.Result = HTRIGHT
-                                End If
+                    ' LParam packs the screen x in its low 16 bits and y in its high 16 bits,
+                    ' both signed, as they are left of or above the primary monitor.
+                    ' PointToClient then makes the point relative to this control.
+                    Dim pos As Point = New Point(CInt(m.LParam.ToInt64() << 48 >> 48), CInt(m.LParam.ToInt64() << 32 >> 48))
+                    pos = Me.PointToClient(pos)
+                    ' When the form is maximized no border codes are returned, so its edges
+                    ' cannot be grabbed.
+                    If Not form.WindowState = FormWindowState.Maximized Then
+                        ' For a client size of 740 by 675 and a space of 10, point (5, 670)
+                        ' has X <= 10 and Y >= 665, so it returns HTBOTTOMLEFT. Point (300, 5)
+                        ' returns HTTOP.
+                        If pos.X <= space Then
+                            If pos.Y <= space Then
+                                m.Result = HTTOPLEFT
+                            ElseIf pos.Y >= (Me.ClientSize.Height - space) Then
+                                m.Result = HTBOTTOMLEFT
                             Else
-                                ' Points in the middle columns that are away from the top and
-                                ' bottom bands are left with the base result.
-                                If pos.Y <= space Then
-                                    m.Result = HTTOP
-                                ElseIf pos.Y >= (Me.ClientSize.Height - space) Then
-                                    m.Result = HTBOTTOM
-                                End If
+                                m.Result = HTLEFT
+                            End If
+                        ElseIf pos.X >= (Me.ClientSize.Width - space) Then
+                            If pos.Y <= space Then
+                                m.Result = HTTOPRIGHT
+                            ElseIf pos.Y >= (Me.ClientSize.Height - space) Then
+                                m.Result = HTBOTTOMRIGHT
+                            Else
+                                m.Result = HTRIGHT
+                            End If
+                        Else
+                            ' Points in the middle columns that are away from the top and
+                            ' bottom bands are left with the base result.
+                            If pos.Y <= space Then
+                                m.Result = HTTOP
+                            ElseIf pos.Y >= (Me.ClientSize.Height - space) Then
+                                m.Result = HTBOTTOM
                             End If
                         End If
                     End If
