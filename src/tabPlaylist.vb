@@ -107,7 +107,7 @@ Public Class tabPlaylist
 
         ''' <summary>
         ''' True while a background add runs. It is set by the worker thread and again by
-        ''' Do_Something on the UI thread. The file overload of AddLocalFiles checks it to refuse a
+        ''' Do_Action on the UI thread. The file overload of AddLocalFiles checks it to refuse a
         ''' second add while one is running.
         ''' </summary>
         Public Property isAddingLocalFile As Boolean = False
@@ -136,7 +136,7 @@ Public Class tabPlaylist
         ''' <summary>
         ''' Stripes rows by child index: even indexes get white and odd ones get
         ''' Var.itemsCrossColor. For example, items 0, 2 and 4 are white and items 1 and 3 are
-        ''' striped. It is rerun after each batch of items is added in Do_Something.
+        ''' striped. It is rerun after each batch of items is added in Do_Action.
         ''' </summary>
         Public Sub setCrossColor()
             Try
@@ -561,10 +561,10 @@ Public Class tabPlaylist
 
     ''' <summary>
     ''' Lets Operate's background events run UI work through Control.Invoke, passing an action name
-    ''' and an argument that Do_Something dispatches on.
+    ''' and an argument that Do_Action dispatches on.
     ''' </summary>
-    Private Delegate Sub delegateDoSomething(ByVal ActionType As String, ByVal Args As Object)
-    Dim DoSomething As New delegateDoSomething(AddressOf Do_Something)
+    Private Delegate Sub delegateDoAction(ByVal ActionType As String, ByVal Args As Object)
+    Dim DoAction As New delegateDoAction(AddressOf Do_Action)
     ''' <summary>
     ''' Created in tabPlaylist_Load. The public entry points check it for Nothing because they may
     ''' be called before the tab loads.
@@ -733,13 +733,13 @@ Public Class tabPlaylist
             AddHandler menuClearAll.Click, _
                       Sub() Me.op.ClearAll()
             ' Each background event is forwarded to the UI thread with Invoke, which blocks the
-            ' worker until Do_Something finishes.
+            ' worker until Do_Action finishes.
             AddHandler op.onHideLoadingImage, _
-                      Sub() Me.Invoke(Me.DoSomething, "hide_loading_image", Nothing)
+                      Sub() Me.Invoke(Me.DoAction, "hide_loading_image", Nothing)
             AddHandler op.onShowLoadingImage, _
-                      Sub() Me.Invoke(Me.DoSomething, "show_loading_image", Nothing)
+                      Sub() Me.Invoke(Me.DoAction, "show_loading_image", Nothing)
             AddHandler op.onAddLocalMusicIntoPanel, _
-                      Sub(items As ctlPlaylistItem()) Me.Invoke(Me.DoSomething, "add_playlist_item_into_panel", items)
+                      Sub(items As ctlPlaylistItem()) Me.Invoke(Me.DoAction, "add_playlist_item_into_panel", items)
         Catch ex As Exception
 
         End Try
@@ -820,7 +820,7 @@ Public Class tabPlaylist
     ''' Runs on the UI thread through Invoke and is the only place background results touch the
     ''' controls.
     ''' </summary>
-    Private Sub Do_Something(ByVal ActionType As String, ByVal Args As Object)
+    Private Sub Do_Action(ByVal ActionType As String, ByVal Args As Object)
         Try
             Select Case ActionType
                 Case "add_playlist_item_into_panel"

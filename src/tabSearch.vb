@@ -12,9 +12,9 @@ Public Class tabSearch
     Private op As Operate = Nothing
     ''' <summary>
     ''' Passed to Invoke so the worker thread in _StartSearch can run UI work on the control's own
-    ''' thread. It selects the work by the string keys handled in Do_Something.
+    ''' thread. It selects the work by the string keys handled in Do_Action.
     ''' </summary>
-    Private DoSomething As New delegateDoSomething(AddressOf Do_Something)
+    Private DoAction As New delegateDoAction(AddressOf Do_Action)
     Public Event onStartSearch()
     Public Event onEndSearch()
     Public Sub ChangeLanguageText()
@@ -113,7 +113,7 @@ Public Class tabSearch
             Dim SearchText As String = txtBox.Text.Trim
             If SearchText <> "" Then
                 'Display loading image
-                Invoke(DoSomething, "show_loading_image", Nothing)
+                Invoke(DoAction, "show_loading_image", Nothing)
 
                 'Search video urls
                 SearchText = SearchText.Replace(" ", "+").Replace("&", "+").Replace("?", "")
@@ -148,28 +148,28 @@ Public Class tabSearch
                     Next
                     ' Hands the whole array over in one call so the panel is replaced in a single
                     ' layout pass.
-                    Invoke(DoSomething, "add_search_item_into_panel", SearchItems)
+                    Invoke(DoAction, "add_search_item_into_panel", SearchItems)
                 Else
-                    Invoke(DoSomething, "search_no_result", Nothing)
+                    Invoke(DoAction, "search_no_result", Nothing)
                 End If
             End If
             ' The hide step below also runs when the text was empty, so onEndSearch can fire
             ' without a matching onStartSearch.
             isSearching = False
             'Hide loading image
-            Invoke(DoSomething, "hide_loading_image", Nothing)
+            Invoke(DoAction, "hide_loading_image", Nothing)
         Catch ex As Exception
             Tools.log(ex.ToString)
             isSearching = False
-            If IsHandleCreated Then Invoke(DoSomething, "hide_loading_image", Nothing)
+            If IsHandleCreated Then Invoke(DoAction, "hide_loading_image", Nothing)
         End Try
     End Sub
-    Private Delegate Sub delegateDoSomething(ByVal ActionType As String, ByVal Args As Object)
+    Private Delegate Sub delegateDoAction(ByVal ActionType As String, ByVal Args As Object)
     ''' <summary>
     ''' Always called through Invoke, so every branch runs on the UI thread and may touch controls
     ''' directly.
     ''' </summary>
-    Private Sub Do_Something(ByVal ActionType As String, ByVal Args As Object)
+    Private Sub Do_Action(ByVal ActionType As String, ByVal Args As Object)
         Try
             Select Case ActionType
                 Case "add_search_item_into_panel"
