@@ -22,7 +22,7 @@ Public Class frmVideoPreview
         End Get
         Set(ByVal value As ctlSearchItem)
             _searchItem = value
-            If (_searchItem Is Nothing = False) Then
+            If _searchItem IsNot Nothing Then
                 Dim item = _searchItem.videoEntry
                 Me.Text = item.Title
                 CommWindow1.Text = Me.Text

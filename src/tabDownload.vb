@@ -105,7 +105,7 @@ Public Class tabDownload
             Try
                 ' selectedItems is a property that rescans the panel, so the test and the loop
                 ' each build their own array.
-                If selectedItems Is Nothing = False Then
+                If selectedItems IsNot Nothing Then
                     For Each item As ctlDownloadItem In selectedItems
                         item.Start()
                     Next
@@ -122,7 +122,7 @@ Public Class tabDownload
         Public Sub [Stop]()
 
             Try
-                If selectedItems Is Nothing = False Then
+                If selectedItems IsNot Nothing Then
                     For Each item As ctlDownloadItem In selectedItems
                         item.Stop()
                     Next
@@ -140,7 +140,7 @@ Public Class tabDownload
         Public Sub Remove()
 
             Try
-                If selectedItems Is Nothing = False Then
+                If selectedItems IsNot Nothing Then
 
                     p.SuspendLayout()
 
@@ -176,7 +176,7 @@ Public Class tabDownload
 
         Public Sub DeleteFromDisk()
             Try
-                If selectedItems Is Nothing = False Then
+                If selectedItems IsNot Nothing Then
                     ' When confirmation is enabled the user must answer Yes; if the dialog's check
                     ' box was ticked, downloadDeleteConfirm becomes False and later deletes skip
                     ' the question.
@@ -260,11 +260,11 @@ Public Class tabDownload
         ''' </summary>
         Public Sub Play(ByVal player As ctlPlayer, Optional ByVal playItem As ctlDownloadItem = Nothing)
             Try
-                If playItem Is Nothing = False Then
+                If playItem IsNot Nothing Then
                     If playItem.ConvertStatus = ConvertStatus.Complete Then
                         player.Play(playItem.ConvertedFullName)
                     End If
-                ElseIf selectedItem Is Nothing = False Then
+                ElseIf selectedItem IsNot Nothing Then
                     If selectedItem.ConvertStatus = ConvertStatus.Complete Then
                         player.Play(selectedItem.ConvertedFullName)
                     End If
@@ -278,7 +278,7 @@ Public Class tabDownload
             Try
                 ' For a completed item the converted file is selected in its folder; otherwise, or
                 ' with no selection, the configured output folder is opened.
-                If selectedItem Is Nothing = False Then
+                If selectedItem IsNot Nothing Then
                     If selectedItem.ConvertStatus = ConvertStatus.Complete Then
                         OpenFolderAndSelectedFile(selectedItem.ConvertedFullName)
                     Else
@@ -294,7 +294,7 @@ Public Class tabDownload
 
         Public Sub ShowLog()
             Try
-                If selectedItem Is Nothing = False Then
+                If selectedItem IsNot Nothing Then
                     ' Shows the log of the highest-index selected item only, as returned by
                     ' selectedItem.
                     messageBox.showLogInfo(selectedItem.Logs.ToString, Nothing, False)
@@ -306,7 +306,7 @@ Public Class tabDownload
 
         Public Sub ShowFileInformation()
             Try
-                If selectedItem Is Nothing = False Then
+                If selectedItem IsNot Nothing Then
                     ' File information is only shown for a finished conversion, since it is read
                     ' from ConvertedFullName.
                     If selectedItem.ConvertStatus = ConvertStatus.Complete Then
@@ -328,7 +328,7 @@ Public Class tabDownload
 
         Public Sub UnSelectAllItems()
             Try
-                If selectedItems Is Nothing = False Then
+                If selectedItems IsNot Nothing Then
                     For Each item As ctlDownloadItem In selectedItems
                         item.Selected = False
                     Next
@@ -353,7 +353,7 @@ Public Class tabDownload
         Public Sub setSelectedItems(ByVal sender As ctlDownloadItem)
             Try
                 For Each item As ctlDownloadItem In p.Controls
-                    If item Is sender = False Then
+                    If item IsNot sender Then
                         item.Selected = False
                     End If
                 Next
@@ -444,9 +444,9 @@ Public Class tabDownload
         Try
             ' Each saved task is rebuilt through the Info overload of AddToDownload, so restored
             ' items come back paused rather than started.
-            Dim taska() As Task.DownloadTask.Info = Task.DownloadTask.Load(pMain)
-            If taska Is Nothing = False Then
-                For Each taskInfo As Task.DownloadTask.Info In taska
+            Dim infos() As Task.DownloadTask.Info = Task.DownloadTask.Load(pMain)
+            If infos IsNot Nothing Then
+                For Each taskInfo As Task.DownloadTask.Info In infos
                     AddToDownload(taskInfo)
                 Next
             End If
@@ -615,7 +615,7 @@ Public Class tabDownload
                 End If
             Next
 
-            If items Is Nothing = False AndAlso items.Length > 0 Then
+            If items IsNot Nothing AndAlso items.Length > 0 Then
 
                 ' The whole menu reflects only the first selected item, the one with the lowest
                 ' child index, even when several are selected.
@@ -756,7 +756,7 @@ Public Class tabDownload
 
                 ' The anchor is only kept when the plain click left exactly one item selected;
                 ' otherwise it is reset to -1.
-                If op.selectedItems Is Nothing = False AndAlso op.selectedItems.Length = 1 Then
+                If op.selectedItems IsNot Nothing AndAlso op.selectedItems.Length = 1 Then
                     firstItemPosition = op.getPosition(sender)
                 Else
                     firstItemPosition = -1
