@@ -167,7 +167,6 @@ Public Class VideoConverter
         Public Sub [Stop]()
             Try
                 Try
-                    Dim i As Int16 = 0
                     If p IsNot Nothing Then
                         While Not p.HasExited
                             p.StandardInput.Write("q")

@@ -250,7 +250,6 @@ Public Class VideoDownloader
 			Dim osize As Long = strResponse.Read(by, 0, by.Length)
 			ShowStatus(DownloadStatus.Downloading)
 
-			Dim lastDownloadPercent As Long = 0
 			' Fires at once and then every second on a pool thread, updating size and speed while
 			' this loop runs.
 			_timer = New Threading.Timer(TimeCallback)
@@ -369,10 +368,9 @@ Public Class VideoDownloader
 	Private totalDownloadedByte As Long = 0
 	Private Sub TimerCallback_Speed(ByVal state As [Object])
 		Try
-			Dim left As Date = Now
 			' Whole seconds since Start began; during the first second nothing updates, which
 			' avoids dividing by zero.
-			Dim nowSecond As Integer = DateDiff(DateInterval.Second, _downloadCreateTime, left)
+			Dim nowSecond As Integer = DateDiff(DateInterval.Second, _downloadCreateTime, Now)
 			If nowSecond > 0 Then
 				' Averaged over the whole run, including lookup and connection time: 2,000,000 new
 				' bytes after 10 seconds gives 200,000 per second.

@@ -333,10 +333,9 @@ Public Class ctlPlayer
                     ' holds it open.
                     Dim fStream As FileStream = New FileStream(mediaURL, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                     Dim br As BinaryReader = New BinaryReader(fStream)
-                    Dim pbytes() As Byte = Nothing
                     ' The whole file is loaded into memory and handed to OpenStream, so the file
                     ' is not kept open during playback.
-                    pbytes = br.ReadBytes(Fix(fileSize))
+                    Dim pbytes() As Byte = br.ReadBytes(fileSize)
                     If Not zPlayer.OpenStream(True, False, pbytes, fileSize, FileFormat) Then
                         br.Close()
                         fStream.Close()
@@ -369,7 +368,7 @@ Public Class ctlPlayer
                     TimerPosition.Enabled = True
 
                     ShowPosition(0, DurationSeconds)
-                    lblNowPlaying.Text = Path.GetFileNameWithoutExtension((mediaURL))
+                    lblNowPlaying.Text = Path.GetFileNameWithoutExtension(mediaURL)
                     Operate.CurrentPlayingFile = mediaURL
                     RaiseEvent OnPlay(mediaURL)
                 End With
@@ -485,13 +484,11 @@ Public Class ctlPlayer
             ' Ignored while Play is running or before the first track has been played.
             If Not isInit Then
                 If zPlayer IsNot Nothing Then
-                    Dim seekmeth As New libZPlay.TSeekMethod
                     ' Seeks from the start of the stream to the slider value in seconds, so the
                     ' slider value is an absolute position.
-                    seekmeth = libZPlay.TSeekMethod.smFromBeginning
                     Dim timefromstart As New libZPlay.TStreamTime
                     timefromstart.sec = tbPosition.Value
-                    zPlayer.Seek(libZPlay.TTimeFormat.tfSecond, timefromstart, seekmeth) 'modificar el tiempo de la pista a reproducir
+                    zPlayer.Seek(libZPlay.TTimeFormat.tfSecond, timefromstart, libZPlay.TSeekMethod.smFromBeginning)
                     positionTrackbarMouseDown = False
                     ' A seek while paused also resumes playback; PlayerStatus is then set to
                     ' Playing in either case.

@@ -121,7 +121,6 @@ Public Class Task
 						Else
 							rt(i).convertArgs.DeleteVideo = True
 						End If
-						xn_convert = Nothing
 						i += 1
 					Next
 				End If
